@@ -1,0 +1,31 @@
+Imports System.IO
+Public Class Report
+    Private _Utils As New Utils
+    Private Sub ButBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBrowse.Click
+        ' TxtPath takes SelectedPath even when the dialog is cancelled.
+        FBD.ShowDialog()
+        TxtPath.Text = FBD.SelectedPath
+    End Sub
+
+    ''' <summary>
+    ''' An empty name falls back to "Report", and an empty path falls back to the startup folder.
+    ''' </summary>
+    Private Sub ButSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSave.Click
+        Dim Path As String
+        Dim Name As String = "Report"
+        Path = Application.StartupPath
+        If TxtName.Text <> "" Then
+            Name = TxtName.Text
+        End If
+        If TxtPath.Text <> "" Then
+            Path = TxtPath.Text
+        End If
+        _Utils.CreateReport(Path, Name)
+        Close()
+    End Sub
+
+    Private Sub Report_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ReportColors As Colors = Colors.Instance()
+        ReportColors.LoadReportColors()
+    End Sub
+End Class
