@@ -193,7 +193,7 @@ Public Class FindFilmInfo
 
                     Dim FindTrailer As FindTrailer = New FindTrailer
 
-                    _TrailerLink = FindTrailer.Find(_TrailerSearchUrl)
+                    _TrailerLink = FindTrailer.FindLink(_TrailerSearchUrl)
 
                     If _TrailerLink = "" Then
                         ' An empty NY Times result list makes this index throw, and the Catch
@@ -225,7 +225,7 @@ Public Class FindFilmInfo
                 SubLoc3 = ""
             End Try
             Try
-                SubLoc4 = Main.FilmView.SelectedNode.Nodes.Item(0).Nodes.Item(1).Text
+                SubLoc4 = Main.FilmView.SelectedNode.Nodes.Item(1).Nodes.Item(1).Text
             Catch ex As Exception
                 SubLoc4 = ""
             End Try

@@ -78,7 +78,7 @@ Public Class Names
 
             Path = Fol
 
-            MovieName = Fol.Substring(Fol.LastIndexOf("\") + 1, Fol.Length - (Fol.LastIndexOf("\") + 1))
+            MovieName = Fol.Substring(Fol.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, Fol.Length - (Fol.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
 
 
             MovieName = MovieName.Remove(MovieName.LastIndexOf(".avi", StringComparison.OrdinalIgnoreCase), 4)
