@@ -55,7 +55,7 @@ Public Class Main
                     If MySubTitles.GetSubTitles.Count > 0 Then Subs1 = MySubTitles.GetSubTitles(0)
                     If MySubTitles.GetSubTitles2.Count > 0 Then Subs2 = MySubTitles.GetSubTitles2(0)
                 End If
-                AddFilm(Name, MyNames.GetFilesNames(i), IIf(Part2 >= 0, MyNames.GetPart2Paths(Part2), ""), Subs1, Subs2)
+                AddFilm(Name, MyNames.GetFilesNames(i), If(Part2 >= 0, MyNames.GetPart2Paths(Part2), ""), Subs1, Subs2)
             Next
         Catch ex As Exception
             ' A missing movie folder leaves the list with the films found so far.
@@ -214,7 +214,7 @@ Public Class Main
     ''' </summary>
     Private Function FilmPath(ByVal Film As TreeNode, ByVal Group As Integer, ByVal Index As Integer) As String
         Try
-            If Film.Nodes(Group).Nodes.Count = 0 Then Return IIf(Group = 0 And Index = 0, Film.Nodes(0).Text, "")
+            If Film.Nodes(Group).Nodes.Count = 0 Then Return If(Group = 0 And Index = 0, Film.Nodes(0).Text, "")
             Return Film.Nodes(Group).Nodes(Index).Text
         Catch ex As Exception
             Return ""
@@ -241,7 +241,7 @@ Public Class Main
         If FilmView.SelectedNode Is Nothing Then Exit Sub
         Dim Film As TreeNode = FilmView.SelectedNode
         Dim Cd1 As String = FilmPath(Film, 0, 0), Cd2 As String = FilmPath(Film, 0, 1)
-        _Utils.PlayFile(Cd1, GetFrames(Cd1), Cd2, IIf(Cd2 <> "", GetFrames(Cd2), ""), FilmPath(Film, 1, 0), FilmPath(Film, 1, 1))
+        _Utils.PlayFile(Cd1, GetFrames(Cd1), Cd2, If(Cd2 <> "", GetFrames(Cd2), ""), FilmPath(Film, 1, 0), FilmPath(Film, 1, 1))
     End Sub
 
     Private Sub TSTrailer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSTrailer.Click

@@ -1,0 +1,79 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The files a user would have beside MyFilms: Settings.txt, the .db files and a movie folder of
+''' made-up films. Each test lays them out and then starts the main window as the program does.
+''' </summary>
+Public Module World
+    Public ReadOnly Property Home As String
+        Get
+            Return Application.StartupPath
+        End Get
+    End Property
+
+    Public ReadOnly Property Movies As String
+        Get
+            Return Path.Combine(Home, "TestMovies")
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Writes Settings.txt in the order Settings.ButSave_Click writes it.
+    ''' </summary>
+    Public Sub WriteSettings(Optional ByVal MoviesDir As String = Nothing, Optional ByVal PlayerDir As String = "", Optional ByVal FindAll As String = "FALSE", Optional ByVal Gradient As String = "FALSE")
+        If MoviesDir Is Nothing Then MoviesDir = Movies
+        Dim Lines As String() = {"7", "5", FindAll, "FALSE", MoviesDir, PlayerDir, "dvdrip,xvid,cd1,cd2",
+            "20,20,20", "45,45,48", "255,193,37", "255,255,255", "220,220,220", "255,140,0", "255,99,71",
+            "154,205,50", "240,240,240", "30,30,30", "90,90,90", Gradient, "1"}
+        File.WriteAllText(Path.Combine(Home, "Settings.txt"), String.Join(vbCrLf, Lines))
+    End Sub
+
+    ''' <summary>
+    ''' Removes every file the program keeps beside itself, and the movie folder.
+    ''' </summary>
+    Public Sub Reset()
+        For Each Name As String In {"MyFilms.db", "Favourits.db", "Viewed.db", "Manual.txt", "Renamed.txt", "Orginal.txt"}
+            File.Delete(Path.Combine(Home, Name))
+        Next
+        If Directory.Exists(Movies) Then Directory.Delete(Movies, True)
+        If Directory.Exists(Path.Combine(Home, "Graphics")) Then Directory.Delete(Path.Combine(Home, "Graphics"), True)
+        Directory.CreateDirectory(Movies)
+        WriteSettings()
+    End Sub
+
+    ''' <summary>
+    ''' Makes a file under the movie folder; an .avi gets a header holding Frames at byte 48.
+    ''' </summary>
+    Public Function AddFile(ByVal Name As String, Optional ByVal Frames As Integer = 1000) As String
+        Dim FullName As String = Path.Combine(Movies, Name)
+        Directory.CreateDirectory(Path.GetDirectoryName(FullName))
+        Dim Header(63) As Byte
+        Text.Encoding.ASCII.GetBytes("RIFF").CopyTo(Header, 0)
+        Text.Encoding.ASCII.GetBytes("AVI ").CopyTo(Header, 8)
+        BitConverter.GetBytes(Frames).CopyTo(Header, 48)
+        File.WriteAllBytes(FullName, Header)
+        Return FullName
+    End Function
+
+    ''' <summary>
+    ''' Closes the main window of an earlier test and starts a new one, as the program's start does.
+    ''' </summary>
+    Public Function StartMain() As MyFilms.Main
+        MyFilms.My.MyProject.Forms.Main = Nothing
+        MyFilms.My.MyProject.Forms.Settings = Nothing
+        Dim Window As MyFilms.Main = MyFilms.My.MyProject.Forms.Main
+        Window.Show()
+        Application.DoEvents()
+        Return Window
+    End Function
+
+    ''' <summary>
+    ''' The film node with this text, or Nothing.
+    ''' </summary>
+    Public Function FindNode(ByVal Window As MyFilms.Main, ByVal Name As String) As TreeNode
+        For Each Node As TreeNode In Window.FilmView.Nodes
+            If Node.Text = Name Then Return Node
+        Next
+        Return Nothing
+    End Function
+End Module
