@@ -77,3 +77,34 @@ Public Module World
         Return Nothing
     End Function
 End Module
+
+''' <summary>
+''' Writes catalogue rows to MyFilms.db (or another .db), every text column "" unless given.
+''' </summary>
+Public Module Catalogue
+    Public Function Film(ByVal Name As String, ByVal ParamArray Fields() As String) As Dictionary(Of String, String)
+        Dim Row As New Dictionary(Of String, String) From {{"FilmName", Name}}
+        For i As Integer = 0 To Fields.Length - 2 Step 2
+            Row(Fields(i)) = Fields(i + 1)
+        Next
+        Return Row
+    End Function
+
+    Public Sub Save(ByVal FileName As String, ByVal ParamArray Films() As Dictionary(Of String, String))
+        Dim Data As New MyFilms.MyFilmsData
+        Dim Table As DataTable = Data.FilmsTable
+        If FileName = "Favourits.db" Then Table = Data.Favourits
+        If FileName = "Viewed.db" Then Table = Data.Viewed
+        For Each Values In Films
+            Dim Row As DataRow = Table.NewRow
+            For Each Column As DataColumn In Table.Columns
+                If Column.DataType Is GetType(String) AndAlso Column.ColumnName <> "Auto" Then Row(Column) = ""
+            Next
+            For Each Pair In Values
+                Row(Pair.Key) = Pair.Value
+            Next
+            Table.Rows.Add(Row)
+        Next
+        Table.WriteXml(Path.Combine(World.Home, FileName))
+    End Sub
+End Module
