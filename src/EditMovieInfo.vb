@@ -30,7 +30,7 @@ Public Class EditMovieInfo
                         LblHeader.Text = Main.FilmView.SelectedNode.Text.Replace("&", "And")
                         ' If the poster file does not exist, FromFile throws and the outer Catch
                         ' closes the form before any field is filled.
-                        PicFilm.Image = System.Drawing.Image.FromFile(Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg")
+                        PicFilm.Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                         TxtPicPath.Text = Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg"
                         ' Each column is read in its own Try so a column that cannot be read
                         ' leaves only that box empty. A typed row throws when its column holds
@@ -118,7 +118,7 @@ Public Class EditMovieInfo
                     oMyFilmsRow = Main.MyFilmsData1.Viewed.FindByFilmName(Main.FilmView.SelectedNode.Text)
                     If Not (oMyFilmsRow Is Nothing) Then
                         LblHeader.Text = Main.FilmView.SelectedNode.Text
-                        PicFilm.Image = System.Drawing.Image.FromFile(Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg")
+                        PicFilm.Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                         TxtPicPath.Text = Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg"
                         Try
                             TxtDirector.Text = oMyFilmsRow.Director
@@ -225,9 +225,9 @@ Public Class EditMovieInfo
             ' The new Bitmap copies the pixels, so the save writes from memory. The file is always
             ' written as JPEG, even when a .bmp was picked.
             Dim Sourcebitmap As New System.Drawing.Bitmap(PicFilm.Image)
-            Sourcebitmap.Save(Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Sourcebitmap.Save((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
 
-            Main.PicFilm.Image = System.Drawing.Image.FromFile(Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg")
+            Main.PicFilm.Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
             Main.PicFilm.Refresh()
         Catch ex As Exception
 

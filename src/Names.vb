@@ -71,6 +71,8 @@ Public Class Names
         Dim MovieName As String
         Dim counter As Integer = 0
         Dim files() As String = System.IO.Directory.GetFiles(FilmPath, "*avi", IO.SearchOption.AllDirectories)
+        ' In name order, as Windows lists them, so that a first part is scanned before its second.
+        Array.Sort(files)
         Dim FilmFromDisk As String = ""
         Dim first As Boolean = True
         Dim Path As String = ""

@@ -20,6 +20,7 @@ Public Class Report
         If TxtPath.Text <> "" Then
             Path = TxtPath.Text
         End If
+        If Not Path.EndsWith(IO.Path.DirectorySeparatorChar) Then Path &= IO.Path.DirectorySeparatorChar
         _Utils.CreateReport(Path, Name)
         Close()
     End Sub

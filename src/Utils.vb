@@ -1251,7 +1251,7 @@ Public Class Utils
                     ' fetched again until DeleteGraphics removes it. Saving through a new Bitmap
                     ' with ImageFormat.Jpeg writes JPEG data whatever format was downloaded.
                     Dim p2b As New Bitmap(p2.Image)
-                    p2b.Save(p, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    p2b.Save(p.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
 
 
                     'Download Recommended Pictures
@@ -1262,7 +1262,7 @@ Public Class Utils
                         Dim p4 As New PictureBox
                         LoadWebImageToPictureBox(p4, q.Item(8 + RecNum))
                         Dim p4b As New Bitmap(p4.Image)
-                        p4b.Save(p3, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        p4b.Save(p3.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
 
 
                     Next
@@ -1302,12 +1302,12 @@ Public Class Utils
 
                 'Main Path
                 Dim file1 As String
-                file1 = Cd1Path.Substring(Cd1Path.LastIndexOf("\") + 1, Cd1Path.Length - (Cd1Path.LastIndexOf("\") + 1))
+                file1 = Cd1Path.Substring(Cd1Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, Cd1Path.Length - (Cd1Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
 
 
                 'Scnd Path
                 If Not Cd2Path = "" Then
-                    Cd2Name = Cd2Path.Substring(Cd2Path.LastIndexOf("\") + 1, Cd2Path.Length - (Cd2Path.LastIndexOf("\") + 1))
+                    Cd2Name = Cd2Path.Substring(Cd2Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, Cd2Path.Length - (Cd2Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
                 End If
 
                 sw.WriteLine("[Main]")
@@ -1342,10 +1342,10 @@ Public Class Utils
                     sw2.WriteLine("Title=" & Cd2Name.Remove(Cd2Name.LastIndexOf("."), 4))
                 End If
 
-                sw.WriteLine("Directory=" & Cd1Path.Substring(0, Cd1Path.LastIndexOf("\")))
+                sw.WriteLine("Directory=" & Cd1Path.Substring(0, Cd1Path.LastIndexOf(IO.Path.DirectorySeparatorChar)))
 
                 If Not Cd2Path = "" Then
-                    sw2.WriteLine("Directory=" & Cd2Path.Substring(0, Cd2Path.LastIndexOf("\")))
+                    sw2.WriteLine("Directory=" & Cd2Path.Substring(0, Cd2Path.LastIndexOf(IO.Path.DirectorySeparatorChar)))
                 End If
 
                 sw.WriteLine("FName=" & file1)
@@ -1356,15 +1356,15 @@ Public Class Utils
                 If Not Subs1Path = "" Then
 
                     sw.WriteLine("[SubTitles]")
-                    sw.WriteLine("Directory=" & Subs1Path.Substring(0, Subs1Path.LastIndexOf("\")))
-                    sw.WriteLine("Sub1=EN|" & Subs1Path.Substring(Subs1Path.LastIndexOf("\") + 1, Subs1Path.Length - (Subs1Path.LastIndexOf("\") + 1)))
+                    sw.WriteLine("Directory=" & Subs1Path.Substring(0, Subs1Path.LastIndexOf(IO.Path.DirectorySeparatorChar)))
+                    sw.WriteLine("Sub1=EN|" & Subs1Path.Substring(Subs1Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, Subs1Path.Length - (Subs1Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)))
                     sw.WriteLine("DefaultSub=1")
 
                     ' CD2's subtitle section is written only when CD1 also has subtitles.
                     If Subs2Path <> "" Then
                         sw2.WriteLine("[SubTitles]")
-                        sw2.WriteLine("Directory=" & Subs2Path.Substring(0, Subs2Path.LastIndexOf("\")))
-                        sw2.WriteLine("Sub1=EN|" & Subs2Path.Substring(Subs2Path.LastIndexOf("\") + 1, Subs2Path.Length - (Subs2Path.LastIndexOf("\") + 1)))
+                        sw2.WriteLine("Directory=" & Subs2Path.Substring(0, Subs2Path.LastIndexOf(IO.Path.DirectorySeparatorChar)))
+                        sw2.WriteLine("Sub1=EN|" & Subs2Path.Substring(Subs2Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, Subs2Path.Length - (Subs2Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)))
                         sw2.WriteLine("DefaultSub=1")
                     End If
 
@@ -1405,7 +1405,7 @@ Public Class Utils
             Try
 
                 Dim file1 As String
-                file1 = Cd1Path.Substring(Cd1Path.LastIndexOf("\") + 1, Cd1Path.Length - (Cd1Path.LastIndexOf("\") + 1))
+                file1 = Cd1Path.Substring(Cd1Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, Cd1Path.Length - (Cd1Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
 
 
                 sw.WriteLine("[MV2 CONFIG FILE]")

@@ -192,9 +192,10 @@ Module Program
 
 #Region "Escapes"
 
-    ' Plain HTML, as the search engine, the second review site and the others write it.
+    ' Plain HTML, as the search engine, the second review site and the others write it; letters
+    ' beyond ASCII (the Hebrew site's) stay as they are.
     Function Esc(s As String) As String
-        Return WebUtility.HtmlEncode(s)
+        Return s.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;").Replace("'", "&#39;")
     End Function
 
     ' The film database writes & " ' and every letter beyond ASCII as numeric entities; its parsers

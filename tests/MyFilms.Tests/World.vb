@@ -23,7 +23,7 @@ Public Module World
     Public Sub WriteSettings(Optional ByVal MoviesDir As String = Nothing, Optional ByVal PlayerDir As String = "", Optional ByVal FindAll As String = "FALSE", Optional ByVal Gradient As String = "FALSE")
         If MoviesDir Is Nothing Then MoviesDir = Movies
         Dim Lines As String() = {"7", "5", FindAll, "FALSE", MoviesDir, PlayerDir, "dvdrip,xvid,cd1,cd2",
-            "20,20,20", "45,45,48", "255,193,37", "255,255,255", "220,220,220", "255,140,0", "255,99,71",
+            "1,2,3", "45,45,48", "255,193,37", "255,255,255", "220,220,220", "255,140,0", "255,99,71",
             "154,205,50", "240,240,240", "30,30,30", "90,90,90", Gradient, "1"}
         File.WriteAllText(Path.Combine(Home, "Settings.txt"), String.Join(vbCrLf, Lines))
     End Sub
@@ -107,4 +107,63 @@ Public Module Catalogue
         Next
         Table.WriteXml(Path.Combine(World.Home, FileName))
     End Sub
+End Module
+
+''' <summary>
+''' Dialogs opened with ShowDialog and the stand-ins the commands start.
+''' </summary>
+Public Module Dialogs
+    ''' <summary>
+    ''' Runs Act once the next modal dialog's loop is running, as a user acting on that dialog.
+    ''' </summary>
+    Public Sub OnDialog(ByVal Act As Action)
+        Dim Ticker As New Timer With {.Interval = 200}
+        AddHandler Ticker.Tick, Sub()
+                                    Ticker.Stop()
+                                    Act()
+                                End Sub
+        Ticker.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The repository's folder, found above the test assembly.
+    ''' </summary>
+    Public Function RepoPath(ByVal ParamArray Parts() As String) As String
+        Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(Folder, "stubs"))
+            Folder = Path.GetDirectoryName(Folder)
+        End While
+        Return Path.Combine({Folder}.Concat(Parts).ToArray)
+    End Function
+
+    ''' <summary>
+    ''' Puts the explorer.exe stand-in on PATH with its log in a new folder, and returns the log.
+    ''' </summary>
+    Public Function ExplorerLog() As String
+        Dim LogDir As String = Path.Combine(World.Home, "ExplorerLog")
+        If Directory.Exists(LogDir) Then Directory.Delete(LogDir, True)
+        Directory.CreateDirectory(LogDir)
+        Environment.SetEnvironmentVariable("EXPLORER_LOG_DIR", LogDir)
+        Dim Bin As String = RepoPath("stubs", "explorer", "bin")
+        If Not Environment.GetEnvironmentVariable("PATH").Contains(Bin) Then Environment.SetEnvironmentVariable("PATH", Bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Return Path.Combine(LogDir, "explorer.log")
+    End Function
+
+    ''' <summary>
+    ''' Waits up to ten seconds for a file that a started process writes, and returns its text.
+    ''' </summary>
+    Public Function WaitForText(ByVal FileName As String, ByVal Expected As String) As String
+        Dim Text As String = ""
+        For i As Integer = 1 To 100
+            If File.Exists(FileName) Then
+                Try
+                    Text = File.ReadAllText(FileName)
+                Catch ex As IOException
+                End Try
+                If Text.Contains(Expected) Then Exit For
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return Text
+    End Function
 End Module
