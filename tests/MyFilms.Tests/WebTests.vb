@@ -1,0 +1,114 @@
+''' <summary>
+''' Find info, Find all, Top Ten and the update check (jobs 4, 5, 19, 21) against the web sites'
+''' stand-in, which the test starts and MyFilms reaches as its HTTP proxy.
+''' </summary>
+Public Class WebTests
+    Implements IDisposable
+
+    Private ReadOnly Server As Process
+    Private ReadOnly CatalogueFile As String
+
+    Public Sub New()
+        Dim Port As Integer = 18700 + New Random().Next(200)
+        CatalogueFile = Path.Combine(World.Home, "WebCatalogue.txt")
+        File.Copy(RepoPath("stubs", "WebSites", "Catalogue.txt"), CatalogueFile, True)
+        Dim Start As New ProcessStartInfo("mono", """" & RepoPath("stubs", "WebSites", "bin", "Debug", "net48", "WebSites.exe") & """ " & Port) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Start.EnvironmentVariables("WEBSITES_CATALOGUE") = CatalogueFile
+        Server = Process.Start(Start)
+        Server.BeginOutputReadLine()
+        Threading.Thread.Sleep(1500)
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & Port)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Net.WebRequest.DefaultWebProxy = Nothing
+        Server.Kill()
+    End Sub
+
+    Private Shared Function Row(ByVal Window As MyFilms.Main, ByVal Name As String) As MyFilms.MyFilmsData.FilmsTableRow
+        Return Window.MyFilmsData1.FilmsTable.FindByFilmName(Name)
+    End Function
+
+    <Fact>
+    Public Sub FindInfoSavesTheFilmsDetailsAndPictures()
+        World.Reset()
+        World.AddFile("The.Glass.Orchard.DVDRip.avi")
+        Dim Window = World.StartMain()
+        Window.FilmView.SelectedNode = World.FindNode(Window, "The Glass Orchard")
+        Window.TSFindInfo.PerformClick()
+
+        Dim Film = Row(Window, "The Glass Orchard")
+        Assert.Equal("Martin Kessler", Film.Director)
+        Assert.Equal("7.8", Film.Gold)
+        Assert.Equal("USA", Film.Country)
+        Assert.NotEqual("", Film.Plot)
+        Assert.NotEqual("", Film.Cast)
+        Assert.EndsWith(".mov", Film.TrailerLink)
+        Assert.Equal(Path.Combine(World.Movies, "The.Glass.Orchard.DVDRip.avi"), Film.FilmPath)
+        Assert.Contains("Martin Kessler", File.ReadAllText(Path.Combine(World.Home, "MyFilms.db")))
+        Assert.True(File.Exists(Path.Combine(World.Home, "Graphics", "The Glass Orchard.jpg")))
+        Assert.True(File.Exists(Path.Combine(World.Home, "Graphics", "The Glass OrchardRec5.jpg")))
+        Assert.Equal("Martin Kessler", Window.LblDirector.Text)
+        Assert.NotNull(Window.PicFilm.Image)
+    End Sub
+
+    <Fact>
+    Public Sub FindAllWithFindAllOffSearchesOnlyFilmsNotInTheCatalogue()
+        World.Reset()
+        World.AddFile("Salt.Road.avi")
+        World.AddFile("Iron.Meridian.avi")
+        Catalogue.Save("MyFilms.db", Catalogue.Film("Salt road", "Director", "Kept", "FilmPath", Path.Combine(World.Movies, "Salt.Road.avi"), "Auto", "TRUE"))
+        Dim Window = World.StartMain()
+        Window.TSFindAll.PerformClick()
+        Assert.Equal("Kept", Row(Window, "Salt road").Director)
+        Assert.NotEqual("", Row(Window, "Iron meridian").Director)
+    End Sub
+
+    <Fact>
+    Public Sub TopTenShowsTenPostersAndAFilmsDetails()
+        World.Reset()
+        Dim Window = World.StartMain()
+        Dim Header As String = "", Plot As String = "", Trailer As String = "", Posters As Integer, Ticks As Integer
+        Dim Watch As New Timer With {.Interval = 200}
+        AddHandler Watch.Tick, Sub()
+                     ' Its Load reads the ten films one after the other; the test waits up to a minute.
+                     Dim Top = MyFilms.My.MyProject.Forms.TopTen
+                     Ticks += 1
+                     Posters = {Top.PicFilm1, Top.PicFilm2, Top.PicFilm3, Top.PicFilm4, Top.PicFilm5, Top.PicFilm6, Top.PicFilm7, Top.PicFilm8, Top.PicFilm9, Top.PicFilm10}.Count(Function(p) p.Image IsNot Nothing)
+                     ' Load ends by showing the first film's details.
+                     If Top.LblFilmName.Text = "" AndAlso Ticks < 300 Then Exit Sub
+                     Watch.Stop()
+                     Header = Top.LblHeader.Text
+                     Plot = Top.TxtPlot.Text
+                     Trailer = Top.WMP.URL
+                     Top.Close()
+                 End Sub
+        Watch.Start()
+        Window.TSTopTen.PerformClick()
+        Assert.StartsWith("Top 10 Movies For ", Header)
+        Assert.Equal(10, Posters)
+        Assert.NotEqual("", Plot)
+        Assert.NotEqual("", Trailer)
+    End Sub
+
+    <Fact>
+    Public Sub TheUpdateCheckOpensVersionUpdateOnlyForAnotherVersion()
+        World.Reset()
+        Dim Window = World.StartMain()
+        Dim Opened As Integer = 0
+        Dim Watch As New Timer With {.Interval = 200}
+        AddHandler Watch.Tick, Sub()
+                                   If MyFilms.My.MyProject.Forms.VersionUpdate.Visible Then
+                                       Opened += 1
+                                       MyFilms.My.MyProject.Forms.VersionUpdate.Close()
+                                   End If
+                               End Sub
+        Watch.Start()
+        Window.TSUpdates.PerformClick()
+        Assert.Equal(0, Opened)
+        File.WriteAllText(CatalogueFile, File.ReadAllText(CatalogueFile).Replace("Version=4.2.0.0", "Version=4.3.0.0"))
+        Window.TSUpdates.PerformClick()
+        Watch.Stop()
+        Assert.Equal(1, Opened)
+    End Sub
+End Class
