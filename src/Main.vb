@@ -37,6 +37,8 @@ Public Class Main
     Public Sub TSViewAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSViewAll.Click
         ListState = "All"
         Colors.Instance.LoadMainColors()
+        ' The items that do not fit the bar show in its overflow menu, in the bar's colours.
+        ToolStrip1.OverflowButton.DropDown.BackColor = ToolStrip1.BackColor
         CleanUp()
         FilmView.Nodes.Clear()
         ' With the list still empty, FindViewed's node removal can not take a film that is on disk.
