@@ -360,7 +360,7 @@ Public Class FindTrailer
 
         Case "Ultimate Trailers"
 
-          tempFind = Find(WebSource, """src""", "http://", ".mov", "", "", False)
+          tempFind = Find(WebSource, """src""", "http://", ".mov", "", "", False, 0, 0)
           tempFind = tempFind & ".mov"
 
         Case "Virgin"
@@ -369,7 +369,7 @@ Public Class FindTrailer
 
         Case "Apple"
 
-          tempFind = Find(WebSource, "class=""trailer""", "http", ".mov", "", "", False)
+          tempFind = Find(WebSource, "class=""trailer""", "http", ".mov", "", "", False, 0, 0)
           tempFind &= ".mov"
 
         Case "MovieMaze"
@@ -387,7 +387,7 @@ Public Class FindTrailer
         Case "MovieList"
 
 
-          tempFind = Find(WebSource, "class=""trailer""", "http", ".mov", "", "", False)
+          tempFind = Find(WebSource, "class=""trailer""", "http", ".mov", "", "", False, 0, 0)
           tempFind &= ".mov"
 
         Case "Download Trailer"
@@ -423,11 +423,11 @@ Public Class FindTrailer
 
         Case "MovieMaze"
 
-          tempFind = Find(WebSource, """src""", "/", ".mov", "", "", False)
+          tempFind = Find(WebSource, """src""", "/", ".mov", "", "", False, 0, 0)
 
           ' Find returns "" when no ".mov" follows, so ".mp4" is tried next.
           If tempFind = "" Then
-            tempFind = Find(WebSource, """src""", "/", ".mp4", "", "", False)
+            tempFind = Find(WebSource, """src""", "/", ".mp4", "", "", False, 0, 0)
             tempFind = "http://www.moviemaze.de" & tempFind & ".mp4"
           Else
             tempFind = "http://www.moviemaze.de" & tempFind & ".mov"

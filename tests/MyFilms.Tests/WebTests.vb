@@ -52,6 +52,39 @@ Public Class WebTests
         Assert.NotNull(Window.PicFilm.Image)
     End Sub
 
+    ''' <summary>
+    ''' Each trailer site's chain ends in a .mov link, and a title the film database holds twice is
+    ''' picked by its year: the newest exact match, or the one after 2004 in the search results.
+    ''' </summary>
+    <Theory>
+    <InlineData("Harbour.of.Thieves.avi", "Harbour of Thieves", "Graham Whitlock", "http://movies.apple.com/")>
+    <InlineData("Midnight.on.the.Rhone.avi", "Midnight on the Rhone", "Claude Marchand", "http://www.moviemaze.de/media/")>
+    <InlineData("Letters.from.the.Edge.of.the.Northern.Sea.avi", "Letters from the Edge of the Northern Sea", "Siobhan Kearney", "http://")>
+    <InlineData("The.Quiet.Hours.of.Doctor.Ambrose.Fairweather.avi", "The Quiet Hours of Doctor Ambrose Fairweather", "Nicholas Penrose", "")>
+    Public Sub FindInfoFollowsTheTrailerChainAndPicksTheTitleByYear(ByVal FileName As String, ByVal Name As String, ByVal Director As String, ByVal Trailer As String)
+        World.Reset()
+        World.AddFile(FileName)
+        Dim Window = World.StartMain()
+        Window.FilmView.SelectedNode = World.FindNode(Window, Name)
+        Window.TSFindInfo.PerformClick()
+        Dim Film = Row(Window, Name)
+        Assert.Equal(Director, Film.Director)
+        Assert.StartsWith(Trailer, Film.TrailerLink)
+        If Trailer <> "" Then Assert.EndsWith(".mov", Film.TrailerLink) Else Assert.Equal("", Film.TrailerLink)
+    End Sub
+
+    <Fact>
+    Public Sub AFilmNoSiteKnowsGetsNoDetails()
+        World.Reset()
+        World.AddFile("Some.Unknown.Film.avi")
+        Dim Window = World.StartMain()
+        Window.FilmView.SelectedNode = World.FindNode(Window, "Some Unknown Film")
+        Window.TSFindInfo.PerformClick()
+        Dim Film = Row(Window, "Some Unknown Film")
+        Assert.True(Film Is Nothing OrElse Film.Director & Film.Plot & Film.TrailerLink = "")
+        Assert.Equal("", Window.LblDirector.Text & Window.TxtPlot.Text)
+    End Sub
+
     <Fact>
     Public Sub FindAllWithFindAllOffSearchesOnlyFilmsNotInTheCatalogue()
         World.Reset()
