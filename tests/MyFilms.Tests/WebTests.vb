@@ -85,16 +85,40 @@ Public Class WebTests
         Assert.Equal("", Window.LblDirector.Text & Window.TxtPlot.Text)
     End Sub
 
+    <Theory>
+    <InlineData("FALSE", "Kept")>
+    <InlineData("TRUE", "Peter Connolly")>
+    Public Sub FindAllSearchesEveryFilmOrOnlyThoseNotInTheCatalogue(ByVal FindAll As String, ByVal SaltRoadDirector As String)
+        World.Reset()
+        World.WriteSettings(FindAll:=FindAll)
+        World.AddFile("Salt.Road.avi")
+        World.AddFile("Iron.Meridian.avi")
+        Catalogue.Save("MyFilms.db", Catalogue.Film("Salt Road", "Director", "Kept", "FilmPath", Path.Combine(World.Movies, "Salt.Road.avi"), "Auto", "TRUE"))
+        Dim Window = World.StartMain()
+        Window.TSFindAll.PerformClick()
+        Assert.Equal(SaltRoadDirector, Row(Window, "Salt Road").Director)
+        Assert.NotEqual("", Row(Window, "Iron Meridian").Director)
+    End Sub
+
     <Fact>
-    Public Sub FindAllWithFindAllOffSearchesOnlyFilmsNotInTheCatalogue()
+    Public Sub AbortStopsFindAll()
         World.Reset()
         World.AddFile("Salt.Road.avi")
         World.AddFile("Iron.Meridian.avi")
-        Catalogue.Save("MyFilms.db", Catalogue.Film("Salt road", "Director", "Kept", "FilmPath", Path.Combine(World.Movies, "Salt.Road.avi"), "Auto", "TRUE"))
+        World.AddFile("The.Glass.Orchard.avi")
         Dim Window = World.StartMain()
+        Dim Watch As New Timer With {.Interval = 50}
+        AddHandler Watch.Tick, Sub()
+                                   If MyFilms.My.MyProject.Forms.FindProgress.Visible Then
+                                       Watch.Stop()
+                                       MyFilms.My.MyProject.Forms.FindProgress.ButAbort.PerformClick()
+                                   End If
+                               End Sub
+        Watch.Start()
         Window.TSFindAll.PerformClick()
-        Assert.Equal("Kept", Row(Window, "Salt road").Director)
-        Assert.NotEqual("", Row(Window, "Iron meridian").Director)
+        Watch.Stop()
+        Assert.True(Window.Abort)
+        Assert.Empty(Window.MyFilmsData1.FilmsTable.Rows)
     End Sub
 
     <Fact>
