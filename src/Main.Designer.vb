@@ -381,6 +381,7 @@ Partial Class Main
         '
         'LblTotal
         '
+        Me.LblTotal.BackColor = System.Drawing.Color.Transparent
         Me.LblTotal.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblTotal.Location = New System.Drawing.Point(8, 650)
         Me.LblTotal.AutoSize = True
@@ -389,6 +390,7 @@ Partial Class Main
         '
         'PicFilm
         '
+        Me.PicFilm.BackColor = System.Drawing.Color.Transparent
         Me.PicFilm.Location = New System.Drawing.Point(316, 16)
         Me.PicFilm.Size = New System.Drawing.Size(128, 172)
         Me.PicFilm.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -397,6 +399,7 @@ Partial Class Main
         '
         'PicStar1
         '
+        Me.PicStar1.BackColor = System.Drawing.Color.Transparent
         Me.PicStar1.Location = New System.Drawing.Point(456, 18)
         Me.PicStar1.Size = New System.Drawing.Size(22, 21)
         Me.PicStar1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -405,6 +408,7 @@ Partial Class Main
         '
         'PicStar2
         '
+        Me.PicStar2.BackColor = System.Drawing.Color.Transparent
         Me.PicStar2.Location = New System.Drawing.Point(478, 18)
         Me.PicStar2.Size = New System.Drawing.Size(22, 21)
         Me.PicStar2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -413,6 +417,7 @@ Partial Class Main
         '
         'PicStar3
         '
+        Me.PicStar3.BackColor = System.Drawing.Color.Transparent
         Me.PicStar3.Location = New System.Drawing.Point(500, 18)
         Me.PicStar3.Size = New System.Drawing.Size(22, 21)
         Me.PicStar3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -421,6 +426,7 @@ Partial Class Main
         '
         'PicStar4
         '
+        Me.PicStar4.BackColor = System.Drawing.Color.Transparent
         Me.PicStar4.Location = New System.Drawing.Point(522, 18)
         Me.PicStar4.Size = New System.Drawing.Size(22, 21)
         Me.PicStar4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -429,6 +435,7 @@ Partial Class Main
         '
         'PicStar5
         '
+        Me.PicStar5.BackColor = System.Drawing.Color.Transparent
         Me.PicStar5.Location = New System.Drawing.Point(544, 18)
         Me.PicStar5.Size = New System.Drawing.Size(22, 21)
         Me.PicStar5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -437,6 +444,7 @@ Partial Class Main
         '
         'PicStar6
         '
+        Me.PicStar6.BackColor = System.Drawing.Color.Transparent
         Me.PicStar6.Location = New System.Drawing.Point(566, 18)
         Me.PicStar6.Size = New System.Drawing.Size(22, 21)
         Me.PicStar6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -445,6 +453,7 @@ Partial Class Main
         '
         'PicStar7
         '
+        Me.PicStar7.BackColor = System.Drawing.Color.Transparent
         Me.PicStar7.Location = New System.Drawing.Point(588, 18)
         Me.PicStar7.Size = New System.Drawing.Size(22, 21)
         Me.PicStar7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -453,6 +462,7 @@ Partial Class Main
         '
         'PicStar8
         '
+        Me.PicStar8.BackColor = System.Drawing.Color.Transparent
         Me.PicStar8.Location = New System.Drawing.Point(610, 18)
         Me.PicStar8.Size = New System.Drawing.Size(22, 21)
         Me.PicStar8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -461,6 +471,7 @@ Partial Class Main
         '
         'PicStar9
         '
+        Me.PicStar9.BackColor = System.Drawing.Color.Transparent
         Me.PicStar9.Location = New System.Drawing.Point(632, 18)
         Me.PicStar9.Size = New System.Drawing.Size(22, 21)
         Me.PicStar9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -469,6 +480,7 @@ Partial Class Main
         '
         'PicStar10
         '
+        Me.PicStar10.BackColor = System.Drawing.Color.Transparent
         Me.PicStar10.Location = New System.Drawing.Point(654, 18)
         Me.PicStar10.Size = New System.Drawing.Size(22, 21)
         Me.PicStar10.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -477,6 +489,7 @@ Partial Class Main
         '
         'Label6
         '
+        Me.Label6.BackColor = System.Drawing.Color.Transparent
         Me.Label6.AutoSize = True
         Me.Label6.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.Label6.Location = New System.Drawing.Point(700, 20)
@@ -486,6 +499,7 @@ Partial Class Main
         '
         'LblRating
         '
+        Me.LblRating.BackColor = System.Drawing.Color.Transparent
         Me.LblRating.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold)
         Me.LblRating.Location = New System.Drawing.Point(770, 18)
         Me.LblRating.AutoSize = True
@@ -494,6 +508,7 @@ Partial Class Main
         '
         'Label1
         '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.AutoSize = True
         Me.Label1.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.Label1.Location = New System.Drawing.Point(456, 50)
@@ -503,6 +518,7 @@ Partial Class Main
         '
         'LblDirector
         '
+        Me.LblDirector.BackColor = System.Drawing.Color.Transparent
         Me.LblDirector.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular)
         Me.LblDirector.Location = New System.Drawing.Point(550, 51)
         Me.LblDirector.AutoSize = True
@@ -511,6 +527,7 @@ Partial Class Main
         '
         'Label2
         '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.AutoSize = True
         Me.Label2.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.Label2.Location = New System.Drawing.Point(456, 72)
@@ -520,6 +537,7 @@ Partial Class Main
         '
         'LblTime
         '
+        Me.LblTime.BackColor = System.Drawing.Color.Transparent
         Me.LblTime.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular)
         Me.LblTime.Location = New System.Drawing.Point(550, 73)
         Me.LblTime.AutoSize = True
@@ -528,6 +546,7 @@ Partial Class Main
         '
         'LLLL
         '
+        Me.LLLL.BackColor = System.Drawing.Color.Transparent
         Me.LLLL.AutoSize = True
         Me.LLLL.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LLLL.Location = New System.Drawing.Point(456, 94)
@@ -537,6 +556,7 @@ Partial Class Main
         '
         'LblGenre
         '
+        Me.LblGenre.BackColor = System.Drawing.Color.Transparent
         Me.LblGenre.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular)
         Me.LblGenre.Location = New System.Drawing.Point(550, 95)
         Me.LblGenre.AutoSize = True
@@ -545,6 +565,7 @@ Partial Class Main
         '
         'LblCountry
         '
+        Me.LblCountry.BackColor = System.Drawing.Color.Transparent
         Me.LblCountry.AutoSize = True
         Me.LblCountry.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblCountry.Location = New System.Drawing.Point(456, 116)
@@ -554,6 +575,7 @@ Partial Class Main
         '
         'PicCountry
         '
+        Me.PicCountry.BackColor = System.Drawing.Color.Transparent
         Me.PicCountry.Location = New System.Drawing.Point(550, 116)
         Me.PicCountry.Size = New System.Drawing.Size(24, 16)
         Me.PicCountry.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -562,6 +584,7 @@ Partial Class Main
         '
         'LblCritics
         '
+        Me.LblCritics.BackColor = System.Drawing.Color.Transparent
         Me.LblCritics.AutoSize = True
         Me.LblCritics.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblCritics.Location = New System.Drawing.Point(456, 138)
@@ -571,6 +594,7 @@ Partial Class Main
         '
         'LblCriticsRating
         '
+        Me.LblCriticsRating.BackColor = System.Drawing.Color.Transparent
         Me.LblCriticsRating.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblCriticsRating.Location = New System.Drawing.Point(550, 138)
         Me.LblCriticsRating.AutoSize = True
@@ -579,6 +603,7 @@ Partial Class Main
         '
         'LblUsers
         '
+        Me.LblUsers.BackColor = System.Drawing.Color.Transparent
         Me.LblUsers.AutoSize = True
         Me.LblUsers.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblUsers.Location = New System.Drawing.Point(456, 160)
@@ -588,6 +613,7 @@ Partial Class Main
         '
         'LblUsersRating
         '
+        Me.LblUsersRating.BackColor = System.Drawing.Color.Transparent
         Me.LblUsersRating.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblUsersRating.Location = New System.Drawing.Point(550, 160)
         Me.LblUsersRating.AutoSize = True
@@ -596,6 +622,7 @@ Partial Class Main
         '
         'LblBoxOffice
         '
+        Me.LblBoxOffice.BackColor = System.Drawing.Color.Transparent
         Me.LblBoxOffice.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblBoxOffice.Location = New System.Drawing.Point(700, 138)
         Me.LblBoxOffice.AutoSize = True
@@ -604,6 +631,7 @@ Partial Class Main
         '
         'LblParental
         '
+        Me.LblParental.BackColor = System.Drawing.Color.Transparent
         Me.LblParental.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblParental.Location = New System.Drawing.Point(316, 196)
         Me.LblParental.AutoSize = False
@@ -613,6 +641,7 @@ Partial Class Main
         '
         'Label3
         '
+        Me.Label3.BackColor = System.Drawing.Color.Transparent
         Me.Label3.AutoSize = True
         Me.Label3.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.Label3.Location = New System.Drawing.Point(316, 220)
@@ -634,6 +663,7 @@ Partial Class Main
         '
         'Label4
         '
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.AutoSize = True
         Me.Label4.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.Label4.Location = New System.Drawing.Point(316, 338)
@@ -643,6 +673,7 @@ Partial Class Main
         '
         'LblCast
         '
+        Me.LblCast.BackColor = System.Drawing.Color.Transparent
         Me.LblCast.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular)
         Me.LblCast.Location = New System.Drawing.Point(316, 358)
         Me.LblCast.AutoSize = False
@@ -652,6 +683,7 @@ Partial Class Main
         '
         'LblUserComments
         '
+        Me.LblUserComments.BackColor = System.Drawing.Color.Transparent
         Me.LblUserComments.AutoSize = True
         Me.LblUserComments.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LblUserComments.Location = New System.Drawing.Point(670, 338)
@@ -661,6 +693,7 @@ Partial Class Main
         '
         'LblUsrCom
         '
+        Me.LblUsrCom.BackColor = System.Drawing.Color.Transparent
         Me.LblUsrCom.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular)
         Me.LblUsrCom.Location = New System.Drawing.Point(670, 358)
         Me.LblUsrCom.AutoSize = False
@@ -670,6 +703,7 @@ Partial Class Main
         '
         'Label5
         '
+        Me.Label5.BackColor = System.Drawing.Color.Transparent
         Me.Label5.AutoSize = True
         Me.Label5.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
         Me.Label5.Location = New System.Drawing.Point(316, 496)
@@ -679,6 +713,7 @@ Partial Class Main
         '
         'PicRec1
         '
+        Me.PicRec1.BackColor = System.Drawing.Color.Transparent
         Me.PicRec1.Location = New System.Drawing.Point(316, 516)
         Me.PicRec1.Size = New System.Drawing.Size(60, 80)
         Me.PicRec1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -698,6 +733,7 @@ Partial Class Main
         '
         'PicRec2
         '
+        Me.PicRec2.BackColor = System.Drawing.Color.Transparent
         Me.PicRec2.Location = New System.Drawing.Point(456, 516)
         Me.PicRec2.Size = New System.Drawing.Size(60, 80)
         Me.PicRec2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -717,6 +753,7 @@ Partial Class Main
         '
         'PicRec3
         '
+        Me.PicRec3.BackColor = System.Drawing.Color.Transparent
         Me.PicRec3.Location = New System.Drawing.Point(596, 516)
         Me.PicRec3.Size = New System.Drawing.Size(60, 80)
         Me.PicRec3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -736,6 +773,7 @@ Partial Class Main
         '
         'PicRec4
         '
+        Me.PicRec4.BackColor = System.Drawing.Color.Transparent
         Me.PicRec4.Location = New System.Drawing.Point(736, 516)
         Me.PicRec4.Size = New System.Drawing.Size(60, 80)
         Me.PicRec4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -755,6 +793,7 @@ Partial Class Main
         '
         'PicRec5
         '
+        Me.PicRec5.BackColor = System.Drawing.Color.Transparent
         Me.PicRec5.Location = New System.Drawing.Point(876, 516)
         Me.PicRec5.Size = New System.Drawing.Size(60, 80)
         Me.PicRec5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
