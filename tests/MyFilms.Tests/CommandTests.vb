@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The main window's film commands and dialogs (jobs 6-11, 17, 18, 20, 22).
 ''' </summary>
+<Collection("World")>
 Public Class CommandTests
     Private Shared Function Forms() As MyFilms.My.MyProject.MyForms
         Return MyFilms.My.MyProject.Forms
@@ -21,11 +22,10 @@ Public Class CommandTests
     <Fact>
     Public Sub PlayWritesTheMv2PlayerConfigAndStartsThePlayer()
         Dim Player As String = Path.Combine(World.Home, "Player")
-        If Directory.Exists(Player) Then Directory.Delete(Player, True)
+        Dim Window = AlienWindow(Player)
         Directory.CreateDirectory(Path.Combine(Player, "Config"))
         File.Copy(RepoPath("stubs", "Mv2Player", "bin", "Mv2PlayerPlus.exe"), Path.Combine(Player, "Mv2PlayerPlus.exe"))
         Environment.SetEnvironmentVariable("PLAYER_LOG_DIR", Player)
-        Dim Window = AlienWindow(Player)
         Dim Cd1 = Path.Combine(World.Movies, "Alien", "Alien.CD1.avi")
 
         Window.TSPlay.PerformClick()
@@ -43,10 +43,9 @@ Public Class CommandTests
     <Fact>
     Public Sub PlayWithBSPlayerWritesOnePlaylistForEachCd()
         Dim Player As String = Path.Combine(World.Home, "BSPlayer")
-        If Directory.Exists(Player) Then Directory.Delete(Player, True)
+        Dim Window = AlienWindow(Player)
         Directory.CreateDirectory(Player)
         File.WriteAllText(Path.Combine(Player, "bsplayer.exe"), "")
-        Dim Window = AlienWindow(Player)
 
         Window.TSPlay.PerformClick()
 
@@ -59,8 +58,8 @@ Public Class CommandTests
 
     <Fact>
     Public Sub TrailerReportAndAboutOpenTheirPagesThroughExplorer()
-        Dim Log = ExplorerLog()
         World.Reset()
+        Dim Log = ExplorerLog()
         Catalogue.Save("MyFilms.db", Catalogue.Film("Heat", "TrailerLink", "http://trailers.example/heat.mov", "Plot", "Crime in L.A.", "Auto", "FALSE"))
         Dim Window = World.StartMain()
         Window.FilmView.SelectedNode = World.FindNode(Window, "Heat")

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The main window's lists and details (jobs 2, 3, 12-16), through Main and the classes it calls.
 ''' </summary>
+<Collection("World")>
 Public Class ListTests
     Private Shared Function Children(ByVal Node As TreeNode) As String()
         Return Node.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).OrderBy(Function(t) t).ToArray

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The search dialog (job 16): ButSearch opens SearchMovie, which lists the films that match.
 ''' </summary>
+<Collection("World")>
 Public Class SearchTests
     <Theory>
     <InlineData("Movie", "ron", ">=", "Ronin")>

@@ -1,3 +1,4 @@
+<Collection("World")>
 Public Class StartTests
     <Fact>
     Public Sub StartShowsThemedMainWindowWithFilmsFromTheMovieFolder()

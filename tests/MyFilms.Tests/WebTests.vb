@@ -2,6 +2,7 @@
 ''' Find info, Find all, Top Ten and the update check (jobs 4, 5, 19, 21) against the web sites'
 ''' stand-in, which the test starts and MyFilms reaches as its HTTP proxy.
 ''' </summary>
+<Collection("World")>
 Public Class WebTests
     Implements IDisposable
 
@@ -23,6 +24,7 @@ Public Class WebTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Net.WebRequest.DefaultWebProxy = Nothing
         Server.Kill()
+        File.Delete(CatalogueFile)
     End Sub
 
     Private Shared Function Row(ByVal Window As MyFilms.Main, ByVal Name As String) As MyFilms.MyFilmsData.FilmsTableRow

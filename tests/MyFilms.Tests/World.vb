@@ -1,6 +1,22 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
+''' The test classes share the files beside the program; after the last one nothing is left there.
+''' </summary>
+<CollectionDefinition("World")>
+Public Class WorldCollection
+    Implements ICollectionFixture(Of WorldCleanup)
+End Class
+
+Public Class WorldCleanup
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        World.Clear()
+    End Sub
+End Class
+
+''' <summary>
 ''' The files a user would have beside MyFilms: Settings.txt, the .db files and a movie folder of
 ''' made-up films. Each test lays them out and then starts the main window as the program does.
 ''' </summary>
@@ -29,14 +45,22 @@ Public Module World
     End Sub
 
     ''' <summary>
-    ''' Removes every file the program keeps beside itself, and the movie folder.
+    ''' Removes every file the program keeps beside itself and everything the tests made there.
     ''' </summary>
-    Public Sub Reset()
-        For Each Name As String In {"MyFilms.db", "Favourits.db", "Viewed.db", "Manual.txt", "Renamed.txt", "Orginal.txt"}
+    Public Sub Clear()
+        For Each Name As String In {"Settings.txt", "MyFilms.db", "Favourits.db", "Viewed.db", "Manual.txt", "Renamed.txt", "Orginal.txt", "poster.jpg"}
             File.Delete(Path.Combine(Home, Name))
         Next
-        If Directory.Exists(Movies) Then Directory.Delete(Movies, True)
-        If Directory.Exists(Path.Combine(Home, "Graphics")) Then Directory.Delete(Path.Combine(Home, "Graphics"), True)
+        For Each Name As String In {"TestMovies", "Graphics", "OtherMovies", "Player", "BSPlayer", "Reports", "ExplorerLog"}
+            If Directory.Exists(Path.Combine(Home, Name)) Then Directory.Delete(Path.Combine(Home, Name), True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Starts a test from an empty movie folder and the default Settings.txt.
+    ''' </summary>
+    Public Sub Reset()
+        Clear()
         Directory.CreateDirectory(Movies)
         WriteSettings()
     End Sub
