@@ -425,10 +425,10 @@ Public Class TopTen
                 LoadStars("Half", 1)
                 LoadStars("Gray", 10 - CInt(RateIMDB))
             Else
-                LoadStars("Gold", CInt(RateIMDB))
+                LoadStars("Gold", Int(RateIMDB))
                 If CInt(sGold) = 5 Then
                     LoadStars("Half", 1)
-                    LoadStars("Gray", 10 - CInt(RateIMDB) - 1)
+                    LoadStars("Gray", 10 - Int(RateIMDB) - 1)
                 Else
                     LoadStars("Gray", 10 - CInt(RateIMDB))
                 End If

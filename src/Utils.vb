@@ -275,11 +275,11 @@ Public Class Utils
                             Else
 
 
-                                LoadStars("Gold", gold)
+                                LoadStars("Gold", Int(gold))
 
                                 If CInt(HalfRate) = 5 Then
                                     LoadStars("Half", 1)
-                                    LoadStars("Gray", 10 - CInt(gold) - 1)
+                                    LoadStars("Gray", 10 - Int(gold) - 1)
                                 Else
                                     LoadStars("Gray", 10 - CInt(gold))
                                 End If
@@ -476,11 +476,11 @@ Public Class Utils
                             Else
 
 
-                                LoadStars("Gold", gold)
+                                LoadStars("Gold", Int(gold))
 
                                 If CInt(HalfRate) = 5 Then
                                     LoadStars("Half", 1)
-                                    LoadStars("Gray", 10 - CInt(gold) - 1)
+                                    LoadStars("Gray", 10 - Int(gold) - 1)
                                 Else
                                     LoadStars("Gray", 10 - CInt(gold))
                                 End If
@@ -641,11 +641,11 @@ Public Class Utils
                             Else
 
 
-                                LoadStars("Gold", gold)
+                                LoadStars("Gold", Int(gold))
 
                                 If CInt(HalfRate) = 5 Then
                                     LoadStars("Half", 1)
-                                    LoadStars("Gray", 10 - CInt(gold) - 1)
+                                    LoadStars("Gray", 10 - Int(gold) - 1)
                                 Else
                                     LoadStars("Gray", 10 - CInt(gold))
                                 End If

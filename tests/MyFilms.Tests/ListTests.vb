@@ -80,7 +80,7 @@ Public Class ListTests
     ''' </summary>
     <Theory>
     <InlineData("7.8", 7, 1, 2)>
-    <InlineData("6.5", 6, 1, 3)>
+    <InlineData("7.5", 7, 1, 2)>
     <InlineData("7.2", 7, 0, 3)>
     Public Sub TheRatingIsSplitIntoGoldHalfAndGrayStars(ByVal Gold As String, ByVal GoldStars As Integer, ByVal HalfStars As Integer, ByVal GrayStars As Integer)
         World.Reset()
