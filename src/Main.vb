@@ -26,7 +26,7 @@ Public Class Main
         If File.Exists(Application.StartupPath & "\MyFilms.db") Then MyFilmsData1.FilmsTable.ReadXml(Application.StartupPath & "\MyFilms.db")
         If File.Exists(Application.StartupPath & "\Favourits.db") Then MyFilmsData1.Favourits.ReadXml(Application.StartupPath & "\Favourits.db")
         If File.Exists(Application.StartupPath & "\Viewed.db") Then MyFilmsData1.Viewed.ReadXml(Application.StartupPath & "\Viewed.db")
-        Colors.Instance.LoadMainColors()
+        ' View All applies the colours from Settings.txt before it lists the films.
         TSViewAll_Click(Nothing, Nothing)
     End Sub
 
@@ -64,7 +64,7 @@ Public Class Main
         End Try
         _Utils.LoadAllManual()
         FillGenres()
-        LblTotal.Text = FilmView.Nodes.Count.ToString & " Films"
+        ShowTotal()
     End Sub
 
     ''' <summary>
@@ -88,6 +88,13 @@ Public Class Main
     End Sub
 
     ''' <summary>
+    ''' Shows how many films the list holds, as "N Films".
+    ''' </summary>
+    Private Sub ShowTotal()
+        LblTotal.Text = FilmView.Nodes.Count.ToString & " Films"
+    End Sub
+
+    ''' <summary>
     ''' Lists the rows of one table that Include accepts, and shows their count.
     ''' </summary>
     Private Sub ListRows(ByVal State As String, ByVal Table As DataTable, ByVal Include As Func(Of DataRow, Boolean))
@@ -100,7 +107,7 @@ Public Class Main
             Catch ex As Exception
             End Try
         Next
-        LblTotal.Text = FilmView.Nodes.Count.ToString & " Films"
+        ShowTotal()
     End Sub
 
     ''' <summary>
@@ -262,7 +269,7 @@ Public Class Main
         If FilmView.Nodes.Count > Count Then
             Dim Added As TreeNode = FilmView.Nodes(FilmView.Nodes.Count - 1)
             If Added.Text <> "" Then _Utils.AddMovieToDb(Added.Text, FilmPath(Added, 0, 0))
-            LblTotal.Text = FilmView.Nodes.Count.ToString & " Films"
+            ShowTotal()
         End If
     End Sub
 
@@ -281,7 +288,7 @@ Public Class Main
         _Utils.RemoveMovieFromDb(FilmView.SelectedNode.Text)
         _Utils.DeleteGraphics(FilmView.SelectedNode.Text)
         FilmView.SelectedNode.Remove()
-        LblTotal.Text = FilmView.Nodes.Count.ToString & " Films"
+        ShowTotal()
     End Sub
 
     Private Sub ButSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSearch.Click
