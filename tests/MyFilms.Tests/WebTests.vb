@@ -82,8 +82,10 @@ Public Class WebTests
         Dim Window = World.StartMain()
         Window.FilmView.SelectedNode = World.FindNode(Window, "Some Unknown Film")
         Window.TSFindInfo.PerformClick()
+        ' FindInfo saves a row whatever the sites answered (only an exception stops it), here an empty one.
         Dim Film = Row(Window, "Some Unknown Film")
-        Assert.True(Film Is Nothing OrElse Film.Director & Film.Plot & Film.TrailerLink = "")
+        Assert.Equal("0", Film.Gold)
+        Assert.Equal("", Film.Director & Film.Plot & Film.TrailerLink)
         Assert.Equal("", Window.LblDirector.Text & Window.TxtPlot.Text)
     End Sub
 
