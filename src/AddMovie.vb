@@ -23,22 +23,20 @@ Public Class AddMovie
                     TreeNode.Nodes(1).Nodes.Add(TxtSubsCd1Location.Text)
                 End If
                 If TxtSubsCd2Location.Text <> "" Then
-                    ' Relies on the SubTitles node from the branch above; with a CD 2 subtitle but
-                    ' no CD 1 subtitle, Nodes(1) does not exist and the catch reports failure.
+                    ' With a CD 2 subtitle but no CD 1 subtitle, the SubTitles node is added here.
+                    If TreeNode.Nodes.Count = 1 Then TreeNode.Nodes.Add("SubTitles").ForeColor = Color.Cyan
                     TreeNode.Nodes(1).Nodes.Add(TxtSubsCd2Location.Text)
                 End If
+                Main.FilmView.Nodes.Add(TreeNode)
             End If
-            ' Runs whether or not a title was entered, so an empty name still adds a node.
-            Main.FilmView.Nodes.Add(TreeNode)
             ' An empty file is created first so ReadAllText below always has something to read.
             If Not File.Exists(Application.StartupPath & "\Manual.txt") Then
                 Fs = New FileStream(Application.StartupPath & "\Manual.txt", FileMode.Create, FileAccess.Write)
                 Fs.Close()
             End If
             Dim ManualList As String = File.ReadAllText(Application.StartupPath & "\Manual.txt")
-            ' This is a substring test, so a title that appears inside an existing line (for
-            ' example "Alien" within "Aliens") is not appended again.
-            If Not ManualList.Contains(TxtMovieName.Text) Then
+            ' Whole lines are compared, so "Alien" is appended even when "Aliens" is listed.
+            If Not Split(ManualList, vbCrLf).Contains(TxtMovieName.Text) Then
                 ManualList = ManualList & TxtMovieName.Text & vbCrLf
                 File.WriteAllText(Application.StartupPath & "\Manual.txt", ManualList)
             End If
@@ -53,11 +51,10 @@ Public Class AddMovie
         OFD.InitialDirectory = My.Settings.MoviesDir
         OFD.Filter = "Movie files (*.avi)|*.avi|Mpeg Files (*.mpg)|*.mpg"
         OFD.FilterIndex = 1
-        ' Cleared first so that a cancelled dialog leaves an empty path rather than the previous
-        ' selection.
+        ' Cleared first so that an earlier pick does not carry over; a cancelled dialog keeps the
+        ' path as it was.
         OFD.FileName = ""
-        OFD.ShowDialog()
-        TxtMovieCd1Location.Text = OFD.FileName
+        If OFD.ShowDialog() = DialogResult.OK Then TxtMovieCd1Location.Text = OFD.FileName
     End Sub
 
     Private Sub AddMovie_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -80,8 +77,7 @@ Public Class AddMovie
         OFD.Filter = "Movie files (*.avi)|*.avi|Mpeg Files (*.mpg)|*.mpg"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        OFD.ShowDialog()
-        TxtMovieCd2Location.Text = OFD.FileName
+        If OFD.ShowDialog() = DialogResult.OK Then TxtMovieCd2Location.Text = OFD.FileName
     End Sub
 
     Private Sub ButSCD1Browse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButSCD1Browse.Click
@@ -90,8 +86,7 @@ Public Class AddMovie
         OFD.Filter = "Srt files (*.srt)|*.srt|Sub Files (*.sub)|*.sub"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        OFD.ShowDialog()
-        TxtSubsCd1Location.Text = OFD.FileName
+        If OFD.ShowDialog() = DialogResult.OK Then TxtSubsCd1Location.Text = OFD.FileName
     End Sub
 
     Private Sub ButSCD2Browse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButSCD2Browse.Click
@@ -100,8 +95,7 @@ Public Class AddMovie
         OFD.Filter = "Srt files (*.srt)|*.srt|Sub Files (*.sub)|*.sub"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        OFD.ShowDialog()
-        TxtSubsCd2Location.Text = OFD.FileName
+        If OFD.ShowDialog() = DialogResult.OK Then TxtSubsCd2Location.Text = OFD.FileName
     End Sub
 
     Private Sub ChkDvd_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkDvd.CheckedChanged

@@ -28,9 +28,15 @@ Public Class EditMovieInfo
                         ' A Label treats & as a mnemonic marker and would not show it, so it is
                         ' replaced for the header.
                         LblHeader.Text = Main.FilmView.SelectedNode.Text.Replace("&", "And")
-                        ' If the poster file does not exist, FromFile throws and the outer Catch
-                        ' closes the form before any field is filled.
-                        PicFilm.Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+                        ' A copy of the poster is shown, so its file is not held open. Without a
+                        ' poster file the picture stays empty and the fields are still filled.
+                        Try
+                            Using Poster As Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+                                PicFilm.Image = New Bitmap(Poster)
+                            End Using
+                        Catch ex As Exception
+
+                        End Try
                         TxtPicPath.Text = Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg"
                         ' Each column is read in its own Try so a column that cannot be read
                         ' leaves only that box empty. A typed row throws when its column holds
@@ -117,8 +123,14 @@ Public Class EditMovieInfo
                     Dim oMyFilmsRow As MyFilmsData.ViewedRow = Nothing
                     oMyFilmsRow = Main.MyFilmsData1.Viewed.FindByFilmName(Main.FilmView.SelectedNode.Text)
                     If Not (oMyFilmsRow Is Nothing) Then
-                        LblHeader.Text = Main.FilmView.SelectedNode.Text
-                        PicFilm.Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+                        LblHeader.Text = Main.FilmView.SelectedNode.Text.Replace("&", "And")
+                        Try
+                            Using Poster As Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+                                PicFilm.Image = New Bitmap(Poster)
+                            End Using
+                        Catch ex As Exception
+
+                        End Try
                         TxtPicPath.Text = Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg"
                         Try
                             TxtDirector.Text = oMyFilmsRow.Director
@@ -226,11 +238,16 @@ Public Class EditMovieInfo
             ' written as JPEG, even when a .bmp was picked.
             Dim Sourcebitmap As New System.Drawing.Bitmap(PicFilm.Image)
             Sourcebitmap.Save((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
+            Sourcebitmap.Dispose()
 
-            Main.PicFilm.Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+            ' Main shows a copy too, so the next save can replace the file.
+            Using Poster As Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+                Main.PicFilm.Image = New Bitmap(Poster)
+            End Using
             Main.PicFilm.Refresh()
         Catch ex As Exception
-
+            ' A film without a poster has none to save.
+            If PicFilm.Image IsNot Nothing Then MsgBox("Failed To Save Poster", MsgBoxStyle.Critical)
         End Try
         Try
             If State = "All" Then
@@ -283,10 +300,11 @@ Public Class EditMovieInfo
                 End If
             End If
         Catch ex As Exception
-
+            ' The form stays open, so the edits are not lost.
+            MsgBox("Failed To Save Movie Info", MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
-        ' The form closes whether or not either save step succeeded, and no error is shown.
         Me.Close()
     End Sub
 
@@ -299,10 +317,12 @@ Public Class EditMovieInfo
         OFD.FilterIndex = 1
         OFD.FileName = ""
         ' On Cancel, FileName stays empty, FromFile throws, and the current poster and path are
-        ' kept.
+        ' kept. A copy is shown, so the picked file is not held open.
         OFD.ShowDialog()
         Try
-            PicFilm.Image = System.Drawing.Image.FromFile(OFD.FileName)
+            Using Picked As Image = System.Drawing.Image.FromFile(OFD.FileName)
+                PicFilm.Image = New Bitmap(Picked)
+            End Using
             PicFilm.Refresh()
             TxtPicPath.Text = OFD.FileName
         Catch ex As Exception
@@ -317,10 +337,8 @@ Public Class EditMovieInfo
         OFD.Filter = "Movie files (*.avi)|*.avi|Mpeg Files (*.mpg)|*.mpg"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        ' The result of ShowDialog is not checked. Cancelling leaves FileName empty, which clears
-        ' TxtCd1.
-        OFD.ShowDialog()
-        TxtCd1.Text = OFD.FileName
+        ' Cancelling keeps TxtCd1 as it was.
+        If OFD.ShowDialog() = DialogResult.OK Then TxtCd1.Text = OFD.FileName
 
 
     End Sub
@@ -331,9 +349,8 @@ Public Class EditMovieInfo
         OFD.Filter = "Movie files (*.avi)|*.avi|Mpeg Files (*.mpg)|*.mpg"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        ' As with CD 1, cancelling clears TxtCd2.
-        OFD.ShowDialog()
-        TxtCd2.Text = OFD.FileName
+        ' As with CD 1, cancelling keeps TxtCd2.
+        If OFD.ShowDialog() = DialogResult.OK Then TxtCd2.Text = OFD.FileName
     End Sub
 
     Private Sub ButSubCd1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSubCd1.Click
@@ -342,9 +359,8 @@ Public Class EditMovieInfo
         OFD.Filter = "Srt files (*.srt)|*.srt|Sub Files (*.sub)|*.sub"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        ' Cancelling clears TxtSub1.
-        OFD.ShowDialog()
-        TxtSub1.Text = OFD.FileName
+        ' Cancelling keeps TxtSub1.
+        If OFD.ShowDialog() = DialogResult.OK Then TxtSub1.Text = OFD.FileName
 
     End Sub
 
@@ -354,9 +370,8 @@ Public Class EditMovieInfo
         OFD.Filter = "Srt files (*.srt)|*.srt|Sub Files (*.sub)|*.sub"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        ' Cancelling clears TxtSub2.
-        OFD.ShowDialog()
-        TxtSub2.Text = OFD.FileName
+        ' Cancelling keeps TxtSub2.
+        If OFD.ShowDialog() = DialogResult.OK Then TxtSub2.Text = OFD.FileName
 
     End Sub
 End Class

@@ -2,9 +2,8 @@ Imports System.IO
 Public Class Report
     Private _Utils As New Utils
     Private Sub ButBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBrowse.Click
-        ' TxtPath takes SelectedPath even when the dialog is cancelled.
-        FBD.ShowDialog()
-        TxtPath.Text = FBD.SelectedPath
+        ' A cancelled dialog keeps the typed path.
+        If FBD.ShowDialog() = DialogResult.OK Then TxtPath.Text = FBD.SelectedPath
     End Sub
 
     ''' <summary>

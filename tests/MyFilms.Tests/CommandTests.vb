@@ -85,18 +85,26 @@ Public Class CommandTests
         Assert.Contains("http://www.updates.example", WaitForText(Log, "updates"))
     End Sub
 
+    ''' <summary>
+    ''' Also a subtitle for CD 2 alone, and a name that a longer listed name contains.
+    ''' </summary>
     <Fact>
     Public Sub AnAddedMovieIsKeptAndListedAfterARestart()
         World.Reset()
+        File.WriteAllText(Path.Combine(World.Home, "Manual.txt"), "Home Videos" & vbCrLf)
         Dim Window = World.StartMain()
         OnDialog(Sub()
                      Forms.AddMovie.TxtMovieName.Text = "Home Video"
                      Forms.AddMovie.TxtMovieCd1Location.Text = "/videos/home.avi"
+                     Forms.AddMovie.TxtSubsCd2Location.Text = "/videos/home.srt"
                      Forms.AddMovie.ButAdd.PerformClick()
+                     ' A failed add leaves the dialog open.
+                     Forms.AddMovie.Close()
                  End Sub)
-        Window.TSAddMovie.PerformClick()
+        Assert.Equal(0, Messages(Sub() Window.TSAddMovie.PerformClick()))
         Assert.Equal("1 Films", Window.LblTotal.Text)
-        Assert.Contains("Home Video", File.ReadAllText(Path.Combine(World.Home, "Manual.txt")))
+        Assert.Equal("/videos/home.srt", World.FindNode(Window, "Home Video").Nodes(1).Nodes(0).Text)
+        Assert.Contains("Home Video", File.ReadAllLines(Path.Combine(World.Home, "Manual.txt")))
 
         Window = World.StartMain()
         Assert.Equal("/videos/home.avi", World.FindNode(Window, "Home Video").Nodes(0).Text)
@@ -157,6 +165,33 @@ Public Class CommandTests
         Window.TSEdit.PerformClick()
         Assert.Contains("Michael Mann", File.ReadAllText(Path.Combine(World.Home, Db)))
         Assert.Equal(New Size(20, 30), Image.FromFile(Path.Combine(World.Home, "Graphics", "Heat.jpg")).Size)
+    End Sub
+
+    ''' <summary>
+    ''' A film without a poster file opens with its details; a save that can not write the
+    ''' catalogue says so and keeps the editor open.
+    ''' </summary>
+    <Fact>
+    Public Sub EditWithoutAPosterAndAFailedSaveKeepsTheEdits()
+        World.Reset()
+        Catalogue.Save("MyFilms.db", Catalogue.Film("Heat", "Director", "Mann", "Auto", "FALSE"))
+        Dim Window = World.StartMain()
+        Window.FilmView.SelectedNode = World.FindNode(Window, "Heat")
+        File.Delete(Path.Combine(World.Home, "MyFilms.db"))
+        Directory.CreateDirectory(Path.Combine(World.Home, "MyFilms.db"))
+        Dim Loaded As String = "", Shown As Integer, StillOpen As Boolean
+        OnDialog(Sub()
+                     Loaded = Forms.EditMovieInfo.TxtDirector.Text
+                     Forms.EditMovieInfo.TxtDirector.Text = "Michael Mann"
+                     Shown = Messages(Sub() Forms.EditMovieInfo.ButSave.PerformClick())
+                     StillOpen = Forms.EditMovieInfo.Visible
+                     Forms.EditMovieInfo.Close()
+                 End Sub)
+        Window.TSEdit.PerformClick()
+        Directory.Delete(Path.Combine(World.Home, "MyFilms.db"))
+        Assert.Equal("Mann", Loaded)
+        Assert.Equal(1, Shown)
+        Assert.True(StillOpen)
     End Sub
 
     <Fact>

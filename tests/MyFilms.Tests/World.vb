@@ -150,6 +150,24 @@ Public Module Dialogs
     End Sub
 
     ''' <summary>
+    ''' Runs Act, pressing the button of every message box it shows, and returns how many it showed.
+    ''' </summary>
+    Public Function Messages(ByVal Act As Action) As Integer
+        Dim Shown As Integer = 0
+        Dim Ticker As New Timer With {.Interval = 200}
+        AddHandler Ticker.Tick, Sub()
+                                    For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                        Shown += 1
+                                        Box.Close()
+                                    Next
+                                End Sub
+        Ticker.Start()
+        Act()
+        Ticker.Stop()
+        Return Shown
+    End Function
+
+    ''' <summary>
     ''' The repository's folder, found above the test assembly.
     ''' </summary>
     Public Function RepoPath(ByVal ParamArray Parts() As String) As String
