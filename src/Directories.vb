@@ -25,10 +25,11 @@ Public Class Directories
 
   Private Sub ButAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAdd.Click
     If Exists(My.Settings.MoviesDir) Then
+      Me.FBD.SelectedPath = My.Settings.MoviesDir
+    Else
       Me.FBD.SelectedPath = My.Computer.FileSystem.SpecialDirectories.Desktop
     End If
-    FBD.ShowDialog()
-    If Me.FBD.SelectedPath <> "" Then
+    If FBD.ShowDialog() = DialogResult.OK AndAlso Me.FBD.SelectedPath <> "" Then
       LstDirectories.Items.Add(Me.FBD.SelectedPath)
     End If
   End Sub

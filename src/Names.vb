@@ -100,8 +100,8 @@ Public Class Names
                     End If
                     Dim foundString As Boolean = False
                     ' Only the token is lowercased here, so WordsToCut entries must be lowercase
-                    ' to match. They match anywhere inside a token.
-                    For Each s As String In strToCut.Split(",")
+                    ' to match. They match anywhere inside a token; empty entries are skipped.
+                    For Each s As String In strToCut.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
                         If v.ToLower.Contains(s) Then
                             foundString = True
                             Exit For
@@ -139,7 +139,7 @@ Public Class Names
                         Continue For
                     End If
                     Dim foundString As Boolean = False
-                    For Each s As String In strToCut.Split(",")
+                    For Each s As String In strToCut.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
                         If v.ToLower.Contains(s) Then
                             foundString = True
                             Exit For
@@ -222,10 +222,9 @@ Public Class Names
                 If MovieName.Contains("C.R.A.Z.Y") Then
                     FilmFromDisk = "C.R.A.Z.Y"
                 End If
-                ' Stores the index of the most recently added first part, not of the matching
-                ' title. The pairing holds only when a second part is scanned right after its
-                ' first part. Index and path lists stay parallel.
-                _Part2indexs.Add(_fileNames.Count - 1)
+                ' Stores the index of the matching title, which film still holds after the
+                ' search above. Index and path lists stay parallel.
+                _Part2indexs.Add(_names.IndexOf(film))
                 _Part2Paths.Add(Path)
             End If
 

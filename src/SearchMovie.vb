@@ -101,9 +101,8 @@ Public Class SearchMovie
                         For Each c As String In CastArray
                             If c <> "" Then
                                 ' Only the text before the first dash of each cast line is
-                                ' searched. A line without a dash makes Substring throw, and the
-                                ' Catch skips that whole film.
-                                c = c.Substring(0, c.IndexOf("-"))
+                                ' searched; a line without a dash is searched whole.
+                                c = c.Split("-")(0)
                                 s = s & c & " "
                             End If
                         Next

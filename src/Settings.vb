@@ -108,11 +108,9 @@ Public Class Settings
         ColorInst = lbl.BackColor
     End Sub
     Private Sub ButBrowseMv2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBrowseMv2.Click
-        ' The dialog result is not checked. On Cancel, whatever SelectedPath holds is copied into
-        ' TxtMv2.
+        ' On Cancel, TxtMv2 keeps its text.
         If Directory.Exists(My.Settings.Mv2PlayerDir) Then FBD.SelectedPath = My.Settings.Mv2PlayerDir
-        FBD.ShowDialog()
-        TxtMv2.Text = FBD.SelectedPath
+        If FBD.ShowDialog() = DialogResult.OK Then TxtMv2.Text = FBD.SelectedPath
     End Sub
     ''' <summary>
     ''' Defaults come from the "R,G,B" strings in My.Settings. Nothing reaches Settings.txt until

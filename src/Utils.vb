@@ -159,7 +159,10 @@ Public Class Utils
             If LoadFromFile = True Then
 
                 Dim q As New FileStream(ImageURL, FileMode.Open, FileAccess.Read)
-                pb.Image = Image.FromStream(q)
+                ' A copy is shown, as the image read from the stream needs the stream closed below.
+                Using Loaded As Image = Image.FromStream(q)
+                    pb.Image = New Bitmap(Loaded)
+                End Using
                 pb.Refresh()
                 q.Close()
                 Succeed = True
@@ -960,6 +963,8 @@ Public Class Utils
                             ' Viewed.db is rewritten for every film moved, not once at the end.
                             Main.MyFilmsData1.Viewed.WriteXml(Application.StartupPath & "\Viewed.db")
                             Main.FilmView.Nodes.RemoveAt(i)
+                            ' The next film's node now stands at i.
+                            i -= 1
                         End If
 
                     End If
@@ -1252,6 +1257,8 @@ Public Class Utils
                     ' with ImageFormat.Jpeg writes JPEG data whatever format was downloaded.
                     Dim p2b As New Bitmap(p2.Image)
                     p2b.Save(p.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
+                    p2b.Dispose()
+                    p2.Dispose()
 
 
                     'Download Recommended Pictures
@@ -1263,6 +1270,8 @@ Public Class Utils
                         LoadWebImageToPictureBox(p4, q.Item(8 + RecNum))
                         Dim p4b As New Bitmap(p4.Image)
                         p4b.Save(p3.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
+                        p4b.Dispose()
+                        p4.Dispose()
 
 
                     Next

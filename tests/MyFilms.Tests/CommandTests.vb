@@ -240,6 +240,28 @@ Public Class CommandTests
     End Sub
 
     <Fact>
+    Public Sub CancellingTheFolderDialogAddsNoMovieFolder()
+        World.Reset()
+        Dim Window = World.StartMain()
+        Dim Listed As Integer = -1
+        OnDialog(Sub()
+                     OnDialog(Sub()
+                                  OnDialog(Sub()
+                                               Dim Folders = Application.OpenForms.Cast(Of Form).First(Function(f) f.Text = "Browse For Folder")
+                                               Folders.DialogResult = DialogResult.Cancel
+                                           End Sub)
+                                  Forms.Directories.ButAdd.PerformClick()
+                                  Listed = Forms.Directories.LstDirectories.Items.Count
+                                  Forms.Directories.Close()
+                              End Sub)
+                     Forms.Settings.ButBrowse.PerformClick()
+                     Forms.Settings.Close()
+                 End Sub)
+        Window.TSSettings.PerformClick()
+        Assert.Equal(1, Listed)
+    End Sub
+
+    <Fact>
     Public Sub AnUnhandledExceptionOpensTheErrorReport()
         Dim Shown As String = ""
         OnDialog(Sub()

@@ -7,13 +7,20 @@ Public Class ListTests
         Return Node.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).OrderBy(Function(t) t).ToArray
     End Function
 
+    ''' <summary>
+    ''' Alien's second part lies in a second movie folder, and the cut words end with a comma.
+    ''' </summary>
     <Fact>
     Public Sub ViewAllListsCutNamesSecondPartsSubtitlesRenamedAndManualFilms()
         World.Reset()
+        Dim Other As String = Path.Combine(World.Home, "OtherMovies")
+        World.WriteSettings(World.Movies & "," & Other, WordsToCut:="dvdrip,xvid,cd1,cd2,")
         Dim Matrix = World.AddFile("The.Matrix.DVDRip.XviD.avi")
         Dim MatrixSubs = World.AddFile("The.Matrix.srt")
         Dim Cd1 = World.AddFile(Path.Combine("Alien", "Alien.CD1.avi"))
-        Dim Cd2 = World.AddFile(Path.Combine("Alien", "Alien.CD2.avi"))
+        Directory.CreateDirectory(Other)
+        Dim Cd2 = Path.Combine(Other, "Alien.CD2.avi")
+        File.Move(World.AddFile("Alien.CD2.avi"), Cd2)
         Dim Subs1 = World.AddFile(Path.Combine("Alien", "Alien.CD1.srt"))
         Dim Subs2 = World.AddFile(Path.Combine("Alien", "Alien.CD2.srt"))
         World.AddFile("heat [2002] xvid.avi")
@@ -28,7 +35,7 @@ Public Class ListTests
         Assert.Equal({"Files", "SubTitles"}, Alien.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
         Assert.Equal(Color.Gold, Alien.Nodes(0).ForeColor)
         Assert.Equal(Color.Cyan, Alien.Nodes(1).ForeColor)
-        Assert.Equal({Cd1, Cd2}, Children(Alien.Nodes(0)))
+        Assert.Equal({Cd1, Cd2}.OrderBy(Function(t) t), Children(Alien.Nodes(0)))
         Assert.Equal({Subs1, Subs2}, Children(Alien.Nodes(1)))
         Dim TheMatrix = World.FindNode(Window, "The Matrix")
         Assert.Equal({Matrix}, Children(TheMatrix.Nodes(0)))

@@ -36,9 +36,9 @@ Public Module World
     ''' <summary>
     ''' Writes Settings.txt in the order Settings.ButSave_Click writes it.
     ''' </summary>
-    Public Sub WriteSettings(Optional ByVal MoviesDir As String = Nothing, Optional ByVal PlayerDir As String = "", Optional ByVal FindAll As String = "FALSE", Optional ByVal Gradient As String = "FALSE")
+    Public Sub WriteSettings(Optional ByVal MoviesDir As String = Nothing, Optional ByVal PlayerDir As String = "", Optional ByVal FindAll As String = "FALSE", Optional ByVal Gradient As String = "FALSE", Optional ByVal WordsToCut As String = "dvdrip,xvid,cd1,cd2")
         If MoviesDir Is Nothing Then MoviesDir = Movies
-        Dim Lines As String() = {"7", "5", FindAll, "FALSE", MoviesDir, PlayerDir, "dvdrip,xvid,cd1,cd2",
+        Dim Lines As String() = {"7", "5", FindAll, "FALSE", MoviesDir, PlayerDir, WordsToCut,
             "1,2,3", "45,45,48", "255,193,37", "255,255,255", "220,220,220", "255,140,0", "255,99,71",
             "154,205,50", "240,240,240", "30,30,30", "90,90,90", Gradient, "1"}
         File.WriteAllText(Path.Combine(Home, "Settings.txt"), String.Join(vbCrLf, Lines))
