@@ -66,7 +66,7 @@ Public Class FindFilmInfo
         Dim ContainsChar As Boolean = FilmName.Contains("&")
         If ContainsChar = True Then FilmName = FilmName.Replace("&", "%26")
         FilmName = FilmName.Replace(" ", "%20")
-        FilmName = FilmName.ToLower.Replace(" ii ", " 2 ")
+        FilmName = FilmName.ToLower.Replace("%20ii%20", "%202%20")
 
         Dim f As FindGoogle = New FindGoogle
 
@@ -850,7 +850,7 @@ Public Class FindFilmInfo
             If ImgPath = "" Then
                 _PicturePath = Find(UrlContent, "סדרות", "a href=", "target=", "תנסה לחפש", "", False, 8, 0)
                 If _PicturePath <> "" Then
-                    If Not _PicturePath.Contains("http") Then ImgPath = "http://www.nfo.co.il/" & _PicturePath
+                    If Not _PicturePath.Contains("http") Then ImgPath = "http://www.nfo.co.il/" & _PicturePath Else ImgPath = _PicturePath
                 End If
             End If
 
@@ -862,7 +862,7 @@ Public Class FindFilmInfo
                         _PicturePath = _PicturePath.Replace("=", "")
                         _PicturePath = _PicturePath.Trim("""")
                     End If
-                    If Not _PicturePath.Contains("http") Then ImgPath = "http://www.nfo.co.il/" & _PicturePath
+                    If Not _PicturePath.Contains("http") Then ImgPath = "http://www.nfo.co.il/" & _PicturePath Else ImgPath = _PicturePath
                 End If
             End If
 
@@ -873,7 +873,7 @@ Public Class FindFilmInfo
                     If _PicturePath.Contains("href") Then
                         _PicturePath = _PicturePath.Remove(0, 6)
                     End If
-                    If Not _PicturePath.Contains("http") Then ImgPath = "http://www.nfo.co.il/" & _PicturePath
+                    If Not _PicturePath.Contains("http") Then ImgPath = "http://www.nfo.co.il/" & _PicturePath Else ImgPath = _PicturePath
                 End If
             End If
 
@@ -956,9 +956,8 @@ Public Class FindFilmInfo
                 plotexp = Find(WebSource, "><b", ">", "<b>", "תנסה לחפש", "", False, 3, 1)
             End If
 
-            ' Cutting to 300 characters needs a longer text. A shorter one throws, and the
-            ' function returns "".
-            If plotexp.ToLower.Contains("<strong>") Then plotexp = plotexp.ToLower.Substring(0, 300)
+            ' A text with a bold tag is cut to at most 300 characters.
+            If plotexp.ToLower.Contains("<strong>") Then plotexp = plotexp.ToLower.Substring(0, Math.Min(300, plotexp.Length))
 
             plotexp = plotexp.ToLower.Trim("<<<")
             plotexp = plotexp.ToLower.Replace("<p>", "")
@@ -1041,9 +1040,9 @@ Public Class FindFilmInfo
             Res = Res.TrimEnd(vbCr)
 
             ' AddToFirstTrim 8 is passed only by the nfo picture lookups, and it also cuts the
-            ' result just after ".jpg".
+            ' result just after ".jpg"; a result without ".jpg" is kept whole.
             If AddToFirstTrim = 8 Then
-                If Not (Res.IndexOf(".jpg") + 4) = Res.Length Then Res = Res.Substring(0, Res.IndexOf(".jpg") + 4)
+                If Res.Contains(".jpg") And Not (Res.IndexOf(".jpg") + 4) = Res.Length Then Res = Res.Substring(0, Res.IndexOf(".jpg") + 4)
             End If
 
             Return Res
@@ -1079,10 +1078,9 @@ Public Class FindFilmInfo
                     And FilmTitle = "")
 
                 Try
-                    ' Reads the two characters after "Displaying" (ten letters) as the result
-                    ' count, e.g. "Displaying 5 results" gives " 5", which is 5. A non-number ends
-                    ' the scan.
-                    NumOfResults = WebSource.Substring(WebSource.IndexOf("Displaying") + 10, 2)
+                    ' Reads the number after "Displaying" (ten letters) as the result count, e.g.
+                    ' "Displaying 12 results" gives 12. A non-number ends the scan.
+                    NumOfResults = WebSource.Substring(WebSource.IndexOf("Displaying") + 10, 4).Trim.Split(" ")(0)
                 Catch ex As Exception
                     Exit While
                 End Try

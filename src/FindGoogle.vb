@@ -38,10 +38,13 @@ Public Class FindGoogle
             ' not searched.
             If _FilmName.ToLower.Contains(",el") Then _FilmName = _FilmName.Substring(0, _FilmName.LastIndexOf(","))
             _FilmName = _FilmName.TrimEnd(" ")
-            ' "&" and "'" are percent-encoded so they are not read as query syntax; spaces become
-            ' "+" only afterwards.
+            ' "%", "&", "'", "+" and "#" are percent-encoded so they are not read as query syntax;
+            ' spaces become "+" only afterwards.
+            _FilmName = _FilmName.Replace("%", "%25")
             _FilmName = _FilmName.Replace("&", "%26")
             _FilmName = _FilmName.Replace("'", "%27")
+            _FilmName = _FilmName.Replace("+", "%2B")
+            _FilmName = _FilmName.Replace("#", "%23")
             FilmName = _FilmName.Replace(" ", "+")
             _url = _BaseUrl & FilmName & _EndOfUrl
             Dim url1 As New System.Uri(_url)
@@ -88,6 +91,7 @@ Public Class FindGoogle
             _name = _name.ToLower.Replace("<b>", "")
             _name = _name.ToLower.Replace(" and ", " & ")
             _name = _name.ToLower.Replace("&#39;", "'")
+            _name = _name.ToLower.Replace("&amp;", "&")
             _name = _name.TrimEnd(" ")
             If _name.Length > 40 Then
                 Try

@@ -2,8 +2,7 @@ Imports System
 
 ''' <summary>
 ''' Looks up one film on the movie-review search page and scrapes its details from the HTML by text
-''' markers. Results are kept in fields that are not cleared between calls, so a step that fails
-''' keeps the previous search's value.
+''' markers. Results are kept in fields that each search clears first.
 ''' </summary>
 Public Class FindInNyTimes
 
@@ -42,6 +41,7 @@ Public Class FindInNyTimes
     Public Function FindFilmInNy(ByVal FilmName As String, ByVal Director As String, ByVal OriginalName As String) As ArrayList
 
         'Reset search
+        _PicturePath = "" : _Plot = "" : _Trailer = "" : _Cast = "" : _Time = "" : _Parental = "" : _Year = 0
         _OriginalName = OriginalName
         _FilmName = FilmName.Replace("&#34;", "")
         If _FilmName.Contains("#") Then _FilmName = _OriginalName
@@ -52,11 +52,12 @@ Public Class FindInNyTimes
 
         _FilmName = _FilmName.TrimEnd(" ")
         ' "&" is encoded before the " and " swap and before spaces become "+". For example, "Fish
-        ' and Chips" becomes "Fish %26 Chips" and then "Fish+%26+Chips".
-        _FilmName = _FilmName.Replace("&", "%26")
-        _FilmName = _FilmName.Replace(" and ", " %26 ")
-        _FilmName = _FilmName.Replace("'", "%27")
-        FilmName = _FilmName.Replace(" ", "+")
+        ' and Chips" becomes "Fish %26 Chips" and then "Fish+%26+Chips". _FilmName keeps the plain
+        ' name that the entries are compared with.
+        FilmName = _FilmName.Replace("&", "%26")
+        FilmName = FilmName.Replace(" and ", " %26 ")
+        FilmName = FilmName.Replace("'", "%27")
+        FilmName = FilmName.Replace(" ", "+")
 
         _url = _NyTimesUrl + FilmName + _EndOfUrl
 
@@ -158,14 +159,14 @@ Public Class FindInNyTimes
     End Function
 
     ''' <summary>
-    ''' Returns True whenever the page has no "Movie Titles". Otherwise the text between "title" and
-    ''' "/title" is stripped of punctuation and must contain _OriginalName, ignoring case.
+    ''' For a page without "Movie Titles", the text between "title" and "/title" is stripped of
+    ''' punctuation and must contain _OriginalName, ignoring case. Otherwise it returns True.
     ''' </summary>
     Private Function FindInTitle(ByVal WebContent As String) As Boolean
         'Find in title..
 
         Try
-            If WebContent.Contains("Movie Titles") Then
+            If Not WebContent.Contains("Movie Titles") Then
 
                 Dim Title As String = WebContent.Substring(WebContent.ToLower.IndexOf("title"), WebContent.ToLower.IndexOf("/title") - WebContent.ToLower.IndexOf("title"))
                 Title = Title.Replace(":", "")
@@ -458,7 +459,7 @@ Public Class FindInNyTimes
             For i As Integer = 1 To 50
                 Try
 
-                    _Plot = _Plot.Remove(_Plot.IndexOf("<a"), _Plot.IndexOf(">") + 1 - _Plot.IndexOf("<a"))
+                    _Plot = _Plot.Remove(_Plot.IndexOf("<a"), _Plot.IndexOf(">", _Plot.IndexOf("<a")) + 1 - _Plot.IndexOf("<a"))
 
                 Catch ex As Exception
                     Exit For

@@ -35,13 +35,13 @@ Public Class FindTopTen
     Friend Function FindNewFilms(ByRef result As ArrayList) As Boolean
         _Results = result
         Dim Results As Boolean
-        Web1FindLink(_Utils.GetPageAsString(New Uri(_BaseUrl), "</html>"))
+        Results = Web1FindLink(_Utils.GetPageAsString(New Uri(_BaseUrl), "</html>"))
         Return Results
     End Function
 
     Private Function Web1FindLink(ByVal UrlContent As String) As Boolean
         Try
-            Dim title As String = (Find(UrlContent, "<title>", ">", "<", "/title", "", False, 1, 1, 1))
+            Dim title As String = (Find(UrlContent, "<title>", ">", "<", "/title", "", False, 0, 1, 1))
             title = title.TrimEnd(" ")
             title = title.Substring(title.LastIndexOf(":") + 1, (title.Length) - (title.LastIndexOf(":") + 1))
             _Results.Add(title)

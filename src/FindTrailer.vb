@@ -267,7 +267,7 @@ Public Class FindTrailer
       End If
 
       ' Trailing quotes, spaces and a carriage return are stripped from the extracted value.
-      tempFind = tempFind.TrimEnd(""" ")
+      tempFind = tempFind.TrimEnd(""" ".ToCharArray)
       tempFind = tempFind.TrimEnd(vbCr)
       ' With AddToFirstTrim = 8, anything after the first ".jpg" is cut off.
       If AddToFirstTrim = 8 Then

@@ -17,6 +17,7 @@ Public Class FindYahoo
         Try
 
             _year = Year
+            _picPath = ""
 
             _Results = New ArrayList
 
@@ -46,10 +47,10 @@ Public Class FindYahoo
     Private Function FindPicPath(ByRef WebSource As String) As String
         Dim PicPath As String
         Try
-            ' Cuts to 200 characters before the first ".jpg" and lowercases the shared page. If
+            ' Cuts the shared page to 200 characters before the first ".jpg", keeping its case. If
             ' ".jpg" sits within the first 200 characters, the negative count throws and "" is
             ' returned with the page unchanged.
-            WebSource = WebSource.ToLower.Remove(0, WebSource.ToLower.IndexOf(".jpg") - 200)
+            WebSource = WebSource.Remove(0, WebSource.ToLower.IndexOf(".jpg") - 200)
             ' The link runs from the first "http:" after the cut up to ".jpg". If that "http:"
             ' comes after ".jpg", the length is negative and "" is returned.
             PicPath = WebSource.Substring(WebSource.ToLower.IndexOf("http:"), WebSource.ToLower.IndexOf(".jpg") - WebSource.ToLower.IndexOf("http:"))

@@ -73,11 +73,12 @@ Public Class TopTen
             Try
 
                 ' Reset for each film so a page that is not found does not carry over the previous
-                ' film's poster, genre or rating.
+                ' film's poster, genre, rating or director.
                 _imdbPicPath = ""
                 _genre = ""
                 _userRating = ""
                 _gold = ""
+                _Director = ""
 
                 Try
                     ' A value outside the bar's Minimum..Maximum throws, so each progress update
@@ -140,8 +141,8 @@ Public Class TopTen
                 ' The tooltip is the only place the title is kept. LoadInfo reads it back for
                 ' LblFilmName.
                 ToolTip1.SetToolTip(pics(indexer - 1), FilmRes(indexer))
-                ' MajorResults(i - 1) matches pics(i - 1) only while every earlier film reached
-                ' this Add.
+                ' MajorResults(i - 1) matches pics(i - 1): a film that fails before this Add gets
+                ' an empty entry in the Catch below.
                 MajorResults.Add(NyResults)
                 Try
                     Top10Progress.ProgBarAll.Value = indexer
@@ -149,7 +150,7 @@ Public Class TopTen
                 End Try
                 Application.DoEvents()
             Catch ex As Exception
-
+                If MajorResults.Count < indexer Then MajorResults.Add(New ArrayList)
             End Try
 
         Next
@@ -213,7 +214,7 @@ Public Class TopTen
                 RelevantSource = Find(WebSource, "poster", "src=", "height", "width", "", False, 0, 4)
             End If
 
-            RelevantSource = RelevantSource.Substring(0, RelevantSource.IndexOf(".jpg") + 4)
+            If RelevantSource.Contains(".jpg") Then RelevantSource = RelevantSource.Substring(0, RelevantSource.IndexOf(".jpg") + 4)
             RelevantSource = RelevantSource.Replace(Chr(34), "")
             Return RelevantSource
         Catch ex As Exception

@@ -11,9 +11,10 @@ Public Class Update
             'Get the page html
             HtmlChapter = _Utils.GetPageAsString(uriPage, "</html>")
             ' The page must contain this build's full version string; if it does not, the update
-            ' dialog opens. Any failure while fetching or reading is swallowed.
+            ' dialog opens and True is returned. Any failure while fetching or reading is swallowed.
             If Not HtmlChapter.Contains(Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString) Then
                 VersionUpdate.ShowDialog()
+                Return True
             End If
 
 

@@ -498,18 +498,18 @@ Module Program
     ' /gst/movies/msearch.html?st=t&query=The+Glass+Orchard&by=&sort=year
     ' After "Movie Titles", each entry is '<br><a href="...v_id=N">Name</a> (Year, Director)'.
     ' FindInNyTimes takes the entry whose name and director match, else the last entry named like
-    ' the film (oldest first, so the newest). Nothing found: "Movie Titles" with no entry.
+    ' the film (oldest first, so the newest). Nothing found: a page without "Movie Titles".
     Function ReviewSearchPage(cat As Catalogue, url As Uri) As String
         Dim query = QueryValue(url, "query")
         Dim films = ExactMatches(cat, query, Function(x) x.Plot <> "").Concat(OtherMatches(cat, query, Function(x) x.Plot <> "")).
             OrderBy(Function(f) f.Year).ToList()
         Dim entries = String.Concat(films.Select(Function(f) $"<br><a href=""/gst/movies/movie.html?v_id={f.Number}"">{EscNyt(f.Title)}</a> ({f.Year}, {EscNyt(f.Director)})"))
-        If films.Count = 0 Then entries = "<br>No movie titles match your search."
+        Dim list = If(films.Count = 0, "<p>No movies match your search.</p>", $"<p><b>Movie Titles</b>{entries}<br></p>")
         Return $"<html>
 <head><title>Movies - Search Results</title></head>
 <body>
 <h2>Search Results: {Esc(query)}</h2>
-<p><b>Movie Titles</b>{entries}<br></p>
+{list}
 <p>Sorted by year.</p>
 </body>
 </html>
@@ -665,20 +665,18 @@ Release Date: {ReleaseDate(f)}<br>
 #Region "Top-ten site, update site"
 
     ' www.the-movie-times.com/thrsdir/TopTen.mv: read by FindTopTen. The header is the <title>'s
-    ' text after its last ":" (the page must not start with "<": the parser keeps the first
-    ' character in front of the title text); the names follow 'target="new">' after "update this".
-    ' The ten films are the newest reviewed ones with a box office, for last weekend.
+    ' text after its last ":"; the names follow 'target="new">' after "update this". The ten films
+    ' are the newest ones with a box office, for last weekend.
     Function TopTenPage(cat As Catalogue) As String
         Dim sunday = Date.Today.AddDays(-CInt(Date.Today.DayOfWeek))
         If sunday = Date.Today Then sunday = sunday.AddDays(-7)
         Dim friday = sunday.AddDays(-2)
         Dim ci = Globalization.CultureInfo.InvariantCulture
         Dim dates = friday.ToString("MMMM d", ci) & "-" & If(friday.Month = sunday.Month, sunday.Day.ToString(ci), sunday.ToString("MMMM d", ci)) & ", " & sunday.Year
-        Dim films = cat.Films.Where(Function(f) f.BoxOffice <> "" AndAlso f.Plot <> "").
+        Dim films = cat.Films.Where(Function(f) f.BoxOffice <> "").
             OrderByDescending(Function(f) f.Year).ThenByDescending(Function(f) f.BoxOfficeDollars).Take(10).ToList()
         Dim sb As New StringBuilder
-        sb.Append($"
-<html>
+        sb.Append($"<html>
 <head><title>The Movie Times - Weekend Box Office:{dates}</title></head>
 <body>
 <h1>Weekend Box Office Top Ten</h1>

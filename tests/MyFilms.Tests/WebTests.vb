@@ -75,6 +75,28 @@ Public Class WebTests
         If Trailer <> "" Then Assert.EndsWith(".mov", Film.TrailerLink) Else Assert.Equal("", Film.TrailerLink)
     End Sub
 
+    ''' <summary>
+    ''' The search engine writes "&amp;" in its listing, and the review site's entries spell "and":
+    ''' the older film is picked over a newer one whose name holds it (the review site writes "&" as
+    ''' "&#38;", so only "and" reaches its running time).
+    ''' </summary>
+    <Theory>
+    <InlineData("Bread.&.Circus.avi", "Bread & Circus", "Mara Quist", Nothing)>
+    <InlineData("Salt.and.Pepper.avi", "Salt & Pepper", "Ivo Brandt", "88")>
+    Public Sub FindInfoPicksATitleWithAnAmpersandOnEverySite(ByVal FileName As String, ByVal Name As String, ByVal Director As String, ByVal Time As String)
+        For Each Added In {"Bread & Circus|2006|Mara Quist|96", "Bread & Circus Returns|2009|Olaf Berg|121", "Salt and Pepper|2006|Ivo Brandt|88", "Salt and Pepper Returns|2009|Nina Sholl|133"}
+            Dim Values = Added.Split("|"c)
+            File.AppendAllText(CatalogueFile, String.Format("{0}Title={1}{0}Year={2}{0}Director={3}{0}Runtime={4}{0}Plot=A film.{0}", vbLf, Values(0), Values(1), Values(2), Values(3)))
+        Next
+        World.Reset()
+        World.AddFile(FileName)
+        Dim Window = World.StartMain()
+        Window.FilmView.SelectedNode = World.FindNode(Window, Name)
+        Window.TSFindInfo.PerformClick()
+        Assert.Equal(Director, Row(Window, Name).Director)
+        If Time IsNot Nothing Then Assert.Equal(Time, Row(Window, Name).Time)
+    End Sub
+
     <Fact>
     Public Sub AFilmNoSiteKnowsGetsNoDetails()
         World.Reset()
@@ -125,11 +147,19 @@ Public Class WebTests
         Assert.Empty(Window.MyFilmsData1.FilmsTable.Rows)
     End Sub
 
+    ''' <summary>
+    ''' Salt Road is unknown to the review site (its poster stays empty), and the long title, whose
+    ''' page the search engine does not give, follows films whose pages it gives: each other poster
+    ''' still shows its own film.
+    ''' </summary>
     <Fact>
     Public Sub TopTenShowsTenPostersAndAFilmsDetails()
         World.Reset()
+        Dim Text As String = File.ReadAllText(CatalogueFile).Replace("Year=2009", "Year=2005")
+        File.WriteAllText(CatalogueFile, System.Text.RegularExpressions.Regex.Replace(Text, "Plot=Tom Keane.*", "Plot="))
         Dim Window = World.StartMain()
         Dim Header As String = "", Plot As String = "", Trailer As String = "", Posters As Integer, Ticks As Integer
+        Dim Directors As New Dictionary(Of String, String)
         Dim Watch As New Timer With {.Interval = 200}
         AddHandler Watch.Tick, Sub()
                      ' Its Load reads the ten films one after the other; the test waits up to a minute.
@@ -142,14 +172,20 @@ Public Class WebTests
                      Header = Top.LblHeader.Text
                      Plot = Top.TxtPlot.Text
                      Trailer = Top.WMP.URL
+                     For Each Poster In {Top.PicFilm1, Top.PicFilm2, Top.PicFilm3, Top.PicFilm4, Top.PicFilm5, Top.PicFilm6, Top.PicFilm7, Top.PicFilm8, Top.PicFilm9, Top.PicFilm10}
+                         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Poster, {EventArgs.Empty})
+                         Directors(Top.LblFilmName.Text) = Top.LblDirector.Text
+                     Next
                      Top.Close()
                  End Sub
         Watch.Start()
         Window.TSTopTen.PerformClick()
-        Assert.StartsWith("Top 10 Movies For ", Header)
-        Assert.Equal(10, Posters)
+        Assert.Matches("^Top 10 Movies For \w+ \d+", Header)
+        Assert.Equal(9, Posters)
         Assert.NotEqual("", Plot)
         Assert.NotEqual("", Trailer)
+        Assert.Equal("Martin Kessler", Directors("The Glass Orchard"))
+        Assert.Equal("", Directors("Letters from the Edge of the Northern Sea"))
     End Sub
 
     <Fact>
