@@ -28,15 +28,9 @@ Public Class EditMovieInfo
                         ' A Label treats & as a mnemonic marker and would not show it, so it is
                         ' replaced for the header.
                         LblHeader.Text = Main.FilmView.SelectedNode.Text.Replace("&", "And")
-                        ' A copy of the poster is shown, so its file is not held open. Without a
-                        ' poster file the picture stays empty and the fields are still filled.
-                        Try
-                            Using Poster As Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
-                                PicFilm.Image = New Bitmap(Poster)
-                            End Using
-                        Catch ex As Exception
-
-                        End Try
+                        ' Utils shows a copy of the poster, so its file is not held open. Without
+                        ' a poster file the picture stays empty and the fields are still filled.
+                        _Utils.LoadWebImageToPictureBox(PicFilm, (Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), True)
                         TxtPicPath.Text = Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg"
                         ' Each column is read in its own Try so a column that cannot be read
                         ' leaves only that box empty. A typed row throws when its column holds
@@ -124,13 +118,7 @@ Public Class EditMovieInfo
                     oMyFilmsRow = Main.MyFilmsData1.Viewed.FindByFilmName(Main.FilmView.SelectedNode.Text)
                     If Not (oMyFilmsRow Is Nothing) Then
                         LblHeader.Text = Main.FilmView.SelectedNode.Text.Replace("&", "And")
-                        Try
-                            Using Poster As Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
-                                PicFilm.Image = New Bitmap(Poster)
-                            End Using
-                        Catch ex As Exception
-
-                        End Try
+                        _Utils.LoadWebImageToPictureBox(PicFilm, (Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), True)
                         TxtPicPath.Text = Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg"
                         Try
                             TxtDirector.Text = oMyFilmsRow.Director
@@ -241,10 +229,7 @@ Public Class EditMovieInfo
             Sourcebitmap.Dispose()
 
             ' Main shows a copy too, so the next save can replace the file.
-            Using Poster As Image = System.Drawing.Image.FromFile((Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
-                Main.PicFilm.Image = New Bitmap(Poster)
-            End Using
-            Main.PicFilm.Refresh()
+            _Utils.LoadWebImageToPictureBox(Main.PicFilm, (Application.StartupPath + "\Graphics\" + Main.FilmView.SelectedNode.Text + ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), True)
         Catch ex As Exception
             ' A film without a poster has none to save.
             If PicFilm.Image IsNot Nothing Then MsgBox("Failed To Save Poster", MsgBoxStyle.Critical)
