@@ -310,7 +310,7 @@ Public Class FindFilmInfo
                 Dim ImdbUrl As String = FindFilm(UrlContent)
 
                 If ImdbUrl = "" Then
-                    _url = _ImdbUrl & _url
+                    ' _url already holds the search URL that FindInfo set, so it is kept.
                 Else
                     _url = _BaseUrl & ImdbUrl
                 End If

@@ -74,7 +74,9 @@ Public Class SubTitles
             Dim counter As Integer = 0
             For Each File As String In FullList
                 For Each part As String In NumParts
-                    If File.ToLower.Contains(part.ToLower) Then
+                    ' An "&" word also counts for an "and" in the file name, and is compared with the
+                    ' word count as every other word is.
+                    If File.ToLower.Contains(part.ToLower) OrElse (part = "&" AndAlso File.ToLower.Contains("and")) Then
                         counter += 1
                         If counter = found Then
                             ' cd1 files go to the first list and cd2 files to the second. An
@@ -89,10 +91,6 @@ Public Class SubTitles
                                 _SubTitles.Add(File)
                                 _SubTitles2.Add("")
                             End If
-                        End If
-                    ElseIf part = "&" Then
-                        If File.ToLower.Contains("and") Then
-                            counter += 1
                         End If
                     End If
                 Next

@@ -50,10 +50,17 @@ Public Class TopTen
         _FindNewMoviesDBObject = New FindTopTen
 
         Try
-            _FindNewMoviesDBObject.FindNewFilms(FilmRes)
+            TopTenOk = _FindNewMoviesDBObject.FindNewFilms(FilmRes)
         Catch ex As Exception
-            Return
         End Try
+        ' Without the list there is nothing to show: the progress window closes, the user is told
+        ' and this window closes.
+        If Not TopTenOk Then
+            Top10Progress.Close()
+            MsgBox("Failed To Find Top Ten", MsgBoxStyle.Critical)
+            Me.Close()
+            Return
+        End If
         TopTenOk = False
         ' FilmRes(0) is the header text. Titles sit at 1 to 10 and map to PicFilm1 to PicFilm10
         ' through pics(indexer - 1).

@@ -282,14 +282,14 @@ Module Program
 #Region "Film database (www.imdb.com): read by FindFilmInfo, TopTen and FindTrailer"
 
     ' /find?s=all&q=the%20glass%20orchard
-    ' FindFilmInfo.FindFilm reads each section from "(Displaying N results)" (one digit), then per
+    ' FindFilmInfo.FindFilm reads each section from "(Displaying N results)", then per
     ' result the href up to '">', the name up to "</", and the year between "(" and ")<". It takes
     ' an exact title after 2004 at once, else the newest exact title, else the newest of all.
     ' Nothing found: a page without "Displaying".
     Function DbSearchPage(cat As Catalogue, url As Uri) As String
         Dim query = QueryValue(url, "q")
-        Dim exact = ExactMatches(cat, query).Take(9).ToList()
-        Dim others = OtherMatches(cat, query).Take(9).ToList()
+        Dim exact = ExactMatches(cat, query)
+        Dim others = OtherMatches(cat, query)
         Dim sb As New StringBuilder
         sb.Append($"<html>
 <head><title>IMDb Search</title></head>

@@ -83,16 +83,21 @@ Public Class ListTests
     End Sub
 
     ''' <summary>
-    ''' The rating's last digit picks the half star: above 5, exactly 5 and below 5.
+    ''' The rating's last digit picks the half star: above 5, exactly 5 and below 5, and a half in
+    ''' the Favourites and Viewed lists too.
     ''' </summary>
     <Theory>
-    <InlineData("7.8", 7, 1, 2)>
-    <InlineData("7.5", 7, 1, 2)>
-    <InlineData("7.2", 7, 0, 3)>
-    Public Sub TheRatingIsSplitIntoGoldHalfAndGrayStars(ByVal Gold As String, ByVal GoldStars As Integer, ByVal HalfStars As Integer, ByVal GrayStars As Integer)
+    <InlineData("7.8", 7, 1, 2, "MyFilms.db")>
+    <InlineData("7.5", 7, 1, 2, "MyFilms.db")>
+    <InlineData("7.2", 7, 0, 3, "MyFilms.db")>
+    <InlineData("7.5", 7, 1, 2, "Favourits.db")>
+    <InlineData("7.5", 7, 1, 2, "Viewed.db")>
+    Public Sub TheRatingIsSplitIntoGoldHalfAndGrayStars(ByVal Gold As String, ByVal GoldStars As Integer, ByVal HalfStars As Integer, ByVal GrayStars As Integer, ByVal Db As String)
         World.Reset()
-        Catalogue.Save("MyFilms.db", Catalogue.Film("Heat", "Gold", Gold, "Auto", "FALSE"))
+        Catalogue.Save(Db, Catalogue.Film("Heat", "Gold", Gold, "Auto", "FALSE"))
         Dim Window = World.StartMain()
+        If Db = "Favourits.db" Then Window.TSFavourits.PerformClick()
+        If Db = "Viewed.db" Then Window.TSViewed.PerformClick()
         Window.FilmView.SelectedNode = World.FindNode(Window, "Heat")
         Dim Kinds = {Window.PicStar1, Window.PicStar2, Window.PicStar3, Window.PicStar4, Window.PicStar5, Window.PicStar6, Window.PicStar7, Window.PicStar8, Window.PicStar9, Window.PicStar10}.Select(Function(p) StarKind(p.Image)).ToList
         Assert.Equal(Enumerable.Repeat("Gold", GoldStars).Concat(Enumerable.Repeat("Half", HalfStars)).Concat(Enumerable.Repeat("Gray", GrayStars)), Kinds)

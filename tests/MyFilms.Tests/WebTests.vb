@@ -97,6 +97,25 @@ Public Class WebTests
         If Time IsNot Nothing Then Assert.Equal(Time, Row(Window, Name).Time)
     End Sub
 
+    ''' <summary>
+    ''' A long title (the search engine gives no page for it) that the film database holds ten times,
+    ''' the newest of them not out yet: the search page counts ten results, and the one after 2004
+    ''' that follows the newest is picked.
+    ''' </summary>
+    <Fact>
+    Public Sub FindInfoReadsEveryResultOfATwoDigitCount()
+        Const Name As String = "A Long Journey Down the River of Forgotten Kings"
+        For Each Added In {Now.Year + 1 & "|Ada Vogel", "2006|Petra Lind"}.Concat(Enumerable.Range(1995, 8).Select(Function(y) y & "|Karl Ott"))
+            File.AppendAllText(CatalogueFile, String.Format("{0}Title={1}{0}Year={2}{0}Director={3}{0}Runtime=90{0}Plot=A film.{0}", vbLf, Name, Added.Split("|"c)(0), Added.Split("|"c)(1)))
+        Next
+        World.Reset()
+        World.AddFile(Name.Replace(" ", ".") & ".avi")
+        Dim Window = World.StartMain()
+        Window.FilmView.SelectedNode = World.FindNode(Window, Name)
+        Window.TSFindInfo.PerformClick()
+        Assert.Equal("Petra Lind", Row(Window, Name).Director)
+    End Sub
+
     <Fact>
     Public Sub AFilmNoSiteKnowsGetsNoDetails()
         World.Reset()
@@ -186,6 +205,30 @@ Public Class WebTests
         Assert.NotEqual("", Trailer)
         Assert.Equal("Martin Kessler", Directors("The Glass Orchard"))
         Assert.Equal("", Directors("Letters from the Edge of the Northern Sea"))
+    End Sub
+
+    ''' <summary>
+    ''' Without the top-ten page there is nothing to show: the user is told and both windows close.
+    ''' </summary>
+    <Fact>
+    Public Sub TopTenWithoutItsPageSaysSoAndCloses()
+        World.Reset()
+        Dim Window = World.StartMain()
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
+        Dim Opened As Boolean
+        Dim Watch As New Timer With {.Interval = 500}
+        AddHandler Watch.Tick, Sub()
+                                   For Each Top In Application.OpenForms.OfType(Of MyFilms.TopTen).Where(Function(f) f.Visible).ToList
+                                       Opened = True
+                                       Top.Close()
+                                   Next
+                               End Sub
+        Watch.Start()
+        Dim Shown As Integer = Messages(Sub() Window.TSTopTen.PerformClick())
+        Watch.Stop()
+        Assert.Equal(1, Shown)
+        Assert.False(Opened)
+        Assert.Empty(Application.OpenForms.OfType(Of MyFilms.Top10Progress).Where(Function(f) f.Visible))
     End Sub
 
     <Fact>
