@@ -301,18 +301,12 @@ Public Class EditMovieInfo
         OFD.Filter = "Jpeg files (*.jpg)|*.jpg|Bitmap Files (*.bmp)|*.bmp"
         OFD.FilterIndex = 1
         OFD.FileName = ""
-        ' On Cancel, FileName stays empty, FromFile throws, and the current poster and path are
-        ' kept. A copy is shown, so the picked file is not held open.
+        ' On Cancel, FileName stays empty, the load fails, and the current poster and path are
+        ' kept. Utils shows a copy, so the picked file is not held open.
         OFD.ShowDialog()
-        Try
-            Using Picked As Image = System.Drawing.Image.FromFile(OFD.FileName)
-                PicFilm.Image = New Bitmap(Picked)
-            End Using
-            PicFilm.Refresh()
-            TxtPicPath.Text = OFD.FileName
-        Catch ex As Exception
-
-        End Try
+        Dim Loaded As Boolean
+        _Utils.LoadWebImageToPictureBox(PicFilm, OFD.FileName, True, Loaded)
+        If Loaded Then TxtPicPath.Text = OFD.FileName
 
     End Sub
 

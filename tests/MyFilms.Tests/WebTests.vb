@@ -27,6 +27,13 @@ Public Class WebTests
         File.Delete(CatalogueFile)
     End Sub
 
+    ''' <summary>
+    ''' Adds a film that the review site knows to the stand-in's catalogue.
+    ''' </summary>
+    Private Sub AddToCatalogue(ByVal Title As String, ByVal Year As Integer, ByVal Director As String, ByVal Runtime As Integer)
+        File.AppendAllText(CatalogueFile, String.Format("{0}Title={1}{0}Year={2}{0}Director={3}{0}Runtime={4}{0}Plot=A film.{0}", vbLf, Title, Year, Director, Runtime))
+    End Sub
+
     Private Shared Function Row(ByVal Window As MyFilms.Main, ByVal Name As String) As MyFilms.MyFilmsData.FilmsTableRow
         Return Window.MyFilmsData1.FilmsTable.FindByFilmName(Name)
     End Function
@@ -84,10 +91,10 @@ Public Class WebTests
     <InlineData("Bread.&.Circus.avi", "Bread & Circus", "Mara Quist", Nothing)>
     <InlineData("Salt.and.Pepper.avi", "Salt & Pepper", "Ivo Brandt", "88")>
     Public Sub FindInfoPicksATitleWithAnAmpersandOnEverySite(ByVal FileName As String, ByVal Name As String, ByVal Director As String, ByVal Time As String)
-        For Each Added In {"Bread & Circus|2006|Mara Quist|96", "Bread & Circus Returns|2009|Olaf Berg|121", "Salt and Pepper|2006|Ivo Brandt|88", "Salt and Pepper Returns|2009|Nina Sholl|133"}
-            Dim Values = Added.Split("|"c)
-            File.AppendAllText(CatalogueFile, String.Format("{0}Title={1}{0}Year={2}{0}Director={3}{0}Runtime={4}{0}Plot=A film.{0}", vbLf, Values(0), Values(1), Values(2), Values(3)))
-        Next
+        AddToCatalogue("Bread & Circus", 2006, "Mara Quist", 96)
+        AddToCatalogue("Bread & Circus Returns", 2009, "Olaf Berg", 121)
+        AddToCatalogue("Salt and Pepper", 2006, "Ivo Brandt", 88)
+        AddToCatalogue("Salt and Pepper Returns", 2009, "Nina Sholl", 133)
         World.Reset()
         World.AddFile(FileName)
         Dim Window = World.StartMain()
@@ -105,8 +112,10 @@ Public Class WebTests
     <Fact>
     Public Sub FindInfoReadsEveryResultOfATwoDigitCount()
         Const Name As String = "A Long Journey Down the River of Forgotten Kings"
-        For Each Added In {Now.Year + 1 & "|Ada Vogel", "2006|Petra Lind"}.Concat(Enumerable.Range(1995, 8).Select(Function(y) y & "|Karl Ott"))
-            File.AppendAllText(CatalogueFile, String.Format("{0}Title={1}{0}Year={2}{0}Director={3}{0}Runtime=90{0}Plot=A film.{0}", vbLf, Name, Added.Split("|"c)(0), Added.Split("|"c)(1)))
+        AddToCatalogue(Name, Now.Year + 1, "Ada Vogel", 90)
+        AddToCatalogue(Name, 2006, "Petra Lind", 90)
+        For Year As Integer = 1995 To 2002
+            AddToCatalogue(Name, Year, "Karl Ott", 90)
         Next
         World.Reset()
         World.AddFile(Name.Replace(" ", ".") & ".avi")
