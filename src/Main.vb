@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>
 ''' The main window: the film list on the left, the selected film's details on the right, and one
-''' ToolStrip1 item for each job. The details are filled by Utils; this form only picks which table
+''' ToolStrip1 item for each command. The details are filled by Utils; this form only picks which table
 ''' the selected name is looked up in.
 ''' </summary>
 Public Class Main

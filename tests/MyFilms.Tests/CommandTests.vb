@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window's film commands and dialogs (jobs 6-11, 17, 18, 20, 22).
+''' The main window's film commands and dialogs.
 ''' </summary>
 <Collection("World")>
 Public Class CommandTests
@@ -232,7 +232,7 @@ Public Class CommandTests
         Assert.Equal("8", Lines(0))
         Assert.Equal(MyFilms.My.Settings.TitleBar, Lines(7))
         Assert.Equal("TRUE", Lines(18))
-        Assert.Equal(8D, CDec(MyFilms.My.Settings.TopRated))
+        Assert.Equal(8D, MyFilms.My.Settings.TopRated)
         Assert.Equal("2 Films", Window.LblTotal.Text)
         Assert.Equal(MyFilms.LinearGradientMode.Horizontal, Window.MainPanel.GradientMode)
         Window = World.StartMain()

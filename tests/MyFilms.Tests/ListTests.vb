@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window's lists and details (jobs 2, 3, 12-16), through Main and the classes it calls.
+''' The main window's lists and details, through Main and the classes it calls.
 ''' </summary>
 <Collection("World")>
 Public Class ListTests
@@ -29,7 +29,7 @@ Public Class ListTests
 
         Dim Window = World.StartMain()
 
-        Assert.Equal({"Alien", "Heat 1995", "Home Video", "The Matrix"}, Window.FilmView.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).OrderBy(Function(t) t).ToArray)
+        Assert.Equal({"Alien", "Heat 1995", "Home Video", "The Matrix"}, Listed(Window))
         Assert.Equal("4 Films", Window.LblTotal.Text)
         Dim Alien = World.FindNode(Window, "Alien")
         Assert.Equal({"Files", "SubTitles"}, Alien.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)

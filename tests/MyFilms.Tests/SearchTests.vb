@@ -1,5 +1,5 @@
 ''' <summary>
-''' The search dialog (job 16): ButSearch opens SearchMovie, which lists the films that match.
+''' The search dialog: ButSearch opens SearchMovie, which lists the films that match.
 ''' </summary>
 <Collection("World")>
 Public Class SearchTests

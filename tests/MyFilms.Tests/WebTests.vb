@@ -1,5 +1,5 @@
 ''' <summary>
-''' Find info, Find all, Top Ten and the update check (jobs 4, 5, 19, 21) against the web sites'
+''' Find info, Find all, Top Ten and the update check against the web sites'
 ''' stand-in, which the test starts and MyFilms reaches as its HTTP proxy.
 ''' </summary>
 <Collection("World")>

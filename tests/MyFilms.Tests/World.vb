@@ -66,7 +66,7 @@ Public Module World
     End Sub
 
     ''' <summary>
-    ''' Makes a file under the movie folder; an .avi gets a header holding Frames at byte 48.
+    ''' Makes a file under the movie folder holding an AVI header with Frames at byte 48.
     ''' </summary>
     Public Function AddFile(ByVal Name As String, Optional ByVal Frames As Integer = 1000) As String
         Dim FullName As String = Path.Combine(Movies, Name)
@@ -187,7 +187,7 @@ Public Module Dialogs
         Directory.CreateDirectory(LogDir)
         Environment.SetEnvironmentVariable("EXPLORER_LOG_DIR", LogDir)
         Dim Bin As String = RepoPath("stubs", "explorer", "bin")
-        If Not Environment.GetEnvironmentVariable("PATH").Contains(Bin) Then Environment.SetEnvironmentVariable("PATH", Bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        If Not Environment.GetEnvironmentVariable("PATH").Contains(Bin) Then Environment.SetEnvironmentVariable("PATH", Bin & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
         Return Path.Combine(LogDir, "explorer.log")
     End Function
 
