@@ -2,7 +2,7 @@ Imports System.Diagnostics
 
 Public Class About
 
-Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' Keep this version in step with Label1's "V4.2".
     TxtAbout.Text = "MyFilms - V4.2 Was Written By TELRILIN WELMEVIA And It's A Trade Mark." & vbCrLf & _
 "I Know No One Buy Software Today's But Think About The Developer..." & vbCrLf & _

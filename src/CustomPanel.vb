@@ -84,7 +84,7 @@ Public Class CustomPanel
         If rect.Width <= 0 OrElse rect.Height <= 0 Then Return
         ' Modes outside 0-3 paint the plain colour.
         If _gradientMode >= LinearGradientMode.Horizontal AndAlso _gradientMode <= LinearGradientMode.BackwardDiagonal Then
-            Using brush As New LinearGradientBrush(rect, BackColor, _backColor2, CType(CInt(_gradientMode), Drawing2D.LinearGradientMode))
+            Using brush As New LinearGradientBrush(rect, BackColor, _backColor2, CType(_gradientMode, Drawing2D.LinearGradientMode))
                 e.Graphics.FillRectangle(brush, rect)
             End Using
         Else

@@ -12,7 +12,7 @@ Public Class Directories
 
       If Settings.MDirectories <> "" Then
         ' A path that itself contains a comma comes back as separate entries.
-        dirs = Settings.MDirectories.Split(CType(",", Char))
+        dirs = Settings.MDirectories.Split(","c)
         For Each StrTemp In dirs
           LstDirectories.Items.Add(StrTemp)
         Next

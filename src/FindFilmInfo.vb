@@ -281,7 +281,7 @@ Public Class FindFilmInfo
             If Main.Abort = True Then Exit Function
 
             ' FilmName here is the encoded query form, e.g. spaces appear as "%20".
-            _Utils.WriteToXml(FilmName, SubLoc1, SubLoc2, SubLoc3, SubLoc4, _selectedPic, _genre, _gold.ToString, _plot, _recomended, _recomendedTxt, _userRating, _usrcom, _TrailerLink, _Cast, _Time, _Director, _Country, _Critics, _BoxOffice, _Users, ParentalGuide)
+            _Utils.WriteToXml(FilmName, SubLoc1, SubLoc2, SubLoc3, SubLoc4, _selectedPic, _genre, _gold, _plot, _recomended, _recomendedTxt, _userRating, _usrcom, _TrailerLink, _Cast, _Time, _Director, _Country, _Critics, _BoxOffice, _Users, ParentalGuide)
 
         End If
 
@@ -346,8 +346,6 @@ Public Class FindFilmInfo
 
 
             If UrlContent.Contains("IMDb User Rating:") Then
-
-                Dim WebSource As String = UrlContent
 
                 If _WebName = "" Then
                     _title = FindTitle(UrlContent)
@@ -693,7 +691,7 @@ Public Class FindFilmInfo
 
         Dim Recomendation As ArrayList = New ArrayList
         Dim RecName As String
-        Dim ind, ind2 As Integer
+        Dim ind2 As Integer
 
 
         Try
@@ -731,7 +729,7 @@ Public Class FindFilmInfo
 
         Dim Recomendation As ArrayList = New ArrayList
         Dim RecText As String
-        Dim ind, ind2 As Integer
+        Dim ind2 As Integer
 
         Try
 
@@ -786,7 +784,6 @@ Public Class FindFilmInfo
 
         Dim ActorName, Character, Cast As String
         Cast = ""
-        Dim ind As Integer
 
         Try
 
@@ -886,8 +883,6 @@ Public Class FindFilmInfo
     End Function
 
     Private Function FindImdbPlot(ByVal WebSource As String) As String
-
-        Dim thestring As String = WebSource
 
         Try
             Dim plotexp As String = Find(WebSource, "Plot Outline:", ">", "<a", "more")

@@ -204,12 +204,10 @@ Public Class FindInNyTimes
         Dim movieLink As String
         movieName = ""
         movieLink = ""
-        Dim htmlCode As String = ""
         Dim Director As String = ""
         Dim ComingName As String = ""
         Dim Year As String = ""
         Dim ComingLink As String = ""
-        Dim FirstFilm As String = ""
         Dim dic As New Generic.SortedList(Of Integer, String)()
         Dim dicName As New Generic.SortedList(Of Integer, String)()
 

@@ -34,9 +34,7 @@ Public Class FindTopTen
     ''' </summary>
     Friend Function FindNewFilms(ByRef result As ArrayList) As Boolean
         _Results = result
-        Dim Results As Boolean
-        Results = Web1FindLink(_Utils.GetPageAsString(New Uri(_BaseUrl), "</html>"))
-        Return Results
+        Return Web1FindLink(_Utils.GetPageAsString(New Uri(_BaseUrl), "</html>"))
     End Function
 
     Private Function Web1FindLink(ByVal UrlContent As String) As Boolean

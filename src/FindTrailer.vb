@@ -134,7 +134,7 @@ Public Class FindTrailer
     ElseIf _webPageName = "Ultimate Trailers" Then
 
       ' For example, ".../review.php?id=5" becomes ".../trailer.php?id=5&item=0".
-      _trailerLinkPageUrl = (_url.ToString.Replace("review.php", "trailer.php") & "&item=0")
+      _trailerLinkPageUrl = (_url.Replace("review.php", "trailer.php") & "&item=0")
 
       Return True
 
@@ -216,7 +216,7 @@ Public Class FindTrailer
     Try
 
       Dim tempWebContent, tempFind As String
-      Dim StartChar, lenght, CharToRemove, TempCharToRemove As Integer
+      Dim StartChar, CharToRemove, TempCharToRemove As Integer
       tempWebContent = WebContent.ToLower
       CharToRemove = tempWebContent.IndexOf(What.ToLower)
       WebContent = WebContent.Remove(0 + AddToFirstTrim, CharToRemove)
@@ -288,7 +288,6 @@ Public Class FindTrailer
     'format their links and customize the search for the correct string"
 
 
-    Dim result As String = ""
     Dim tempFind As String = ""
 
     Try
@@ -351,7 +350,6 @@ Public Class FindTrailer
     'format their links and customize the search for the correct string"
 
 
-    Dim result As String = ""
     Dim tempFind As String = ""
 
     Try
@@ -414,7 +412,6 @@ Public Class FindTrailer
     'each web source has a different format so we need to check each site how they 
     'format their links and customize the search for the correct string"
 
-    Dim result As String = ""
     Dim tempFind As String = ""
 
     Try

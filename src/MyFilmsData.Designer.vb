@@ -151,7 +151,7 @@ Partial Public Class MyFilmsData
             Me.columnBoxOffice.Caption = "Column1"
             Me.columnCritics.Caption = "Column1"
             Me.columnUsers.Caption = "Column1"
-            Me.columnAuto.DefaultValue = CType("TRUE",String)
+            Me.columnAuto.DefaultValue = "TRUE"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

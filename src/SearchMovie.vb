@@ -97,7 +97,7 @@ Public Class SearchMovie
                         Dim CastArray() As String
                         ' Splitting on both CR and LF leaves empty entries between them, and these
                         ' are skipped below.
-                        CastArray = filmRow.Cast.Split(CStr(vbNewLine).ToCharArray)
+                        CastArray = filmRow.Cast.Split(vbNewLine.ToCharArray)
                         For Each c As String In CastArray
                             If c <> "" Then
                                 ' Only the text before the first dash of each cast line is
@@ -179,7 +179,6 @@ Public Class SearchMovie
                 FindProg.Value = CounterProgress
                 Try
                     If filmRow.Critics <> "" Then
-                        Dim c As Char = Convert.ToChar(filmRow.Critics.Substring(0, 1))
                         If RadUsBigger.Checked = True Then
                             ' Grades run from A (best) to F, so "at least" keeps letters at or
                             ' before the chosen one. For example, >= C keeps a, b and c. The grade
@@ -211,7 +210,6 @@ Public Class SearchMovie
                 FindProg.Value = CounterProgress
                 Try
                     If filmRow.Users <> "" Then
-                        Dim u As Char = Convert.ToChar(filmRow.Users.Substring(0, 1))
                         If RadUsBigger.Checked = True Then
                             ' The same reversed letter order as the critics' grade applies here:
                             ' "at least" keeps letters at or before the chosen one.

@@ -174,7 +174,6 @@ Public Class TopTen
             ''' PARSE URL's FOR USER RATING, PIC Genre, Score  ''
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''
             If UrlContent.Contains("IMDb User Rating:") Then
-                Dim originalSource As String = UrlContent
 
                 ' FindPicPath must run before FindDirector. FindDirector takes UrlContent ByRef
                 ' and cuts off everything before "director:", so FindGenre then searches only the
@@ -309,7 +308,6 @@ Public Class TopTen
     Public Sub LoadStars(ByVal Star As String, ByVal HowMany As Integer)
         Try
 
-            Dim Resault As String = ""
             Dim Pict As Image = Nothing
             ''''''''''''''''''''''''''''''''''''
             ''' Set The relevant star pic    ''
@@ -449,7 +447,7 @@ Public Class TopTen
         Catch ex As Exception
         End Try
         Try
-            LblFilmName.Text = ToolTip1.GetToolTip(pics(index - 1)).ToString
+            LblFilmName.Text = ToolTip1.GetToolTip(pics(index - 1))
         Catch ex As Exception
         End Try
 
@@ -600,12 +598,12 @@ Public Class TopTen
             Else
 
                 Current = SmallCase.IndexOf(StartSentence) + AddToStart
-                Resault += WebContent.Substring(Current, SmallCase.IndexOf(EndSentence) - Current).TrimStart(CType(" ", Char))
+                Resault += WebContent.Substring(Current, SmallCase.IndexOf(EndSentence) - Current).TrimStart(" "c)
             End If
 
 
-            Resault = Resault.TrimEnd(CType("""", Char))
-            Resault = Resault.TrimEnd(CType(Microsoft.VisualBasic.Constants.vbCr, Char))
+            Resault = Resault.TrimEnd(""""c)
+            Resault = Resault.TrimEnd(ControlChars.Cr)
 
 
             If AddToFirstTrim = 8 Then

@@ -95,7 +95,6 @@ Public Class Utils
     ''' </summary>
     Sub LoadStars(ByVal Star As String, ByVal HowMany As Integer)
         Try
-            Dim b As String = ""
             Dim a As Image = Nothing
             Select Case Star
 
@@ -297,7 +296,7 @@ Public Class Utils
 
 
                     'Load Recommended Pictures
-                    For RecNum As Integer = 1 To 5
+                    For RecNum As Integer = StartRec To EndRec
                         If File.Exists(Application.StartupPath & "\Graphics\" & FilmName & "Rec" & RecNum.ToString & ".jpg") Then
 
                             Select Case RecNum
@@ -324,7 +323,7 @@ Public Class Utils
                     Next
 
                     'Load Recommended Text
-                    For RecNum As Integer = 1 To 5
+                    For RecNum As Integer = StartRec To EndRec
 
                         Select Case RecNum
 
@@ -498,7 +497,7 @@ Public Class Utils
 
 
                     'Load Recommended Pictures
-                    For RecNum As Integer = 1 To 5
+                    For RecNum As Integer = StartRec To EndRec
                         If File.Exists(Application.StartupPath & "\Graphics\" & FilmName & "Rec" & RecNum.ToString & ".jpg") Then
 
                             Select Case RecNum
@@ -525,7 +524,7 @@ Public Class Utils
                     Next
 
                     'Load Recommended Text
-                    For RecNum As Integer = 1 To 5
+                    For RecNum As Integer = StartRec To EndRec
 
                         Select Case RecNum
 
@@ -663,7 +662,7 @@ Public Class Utils
 
 
                     'Load Recommended Pictures
-                    For RecNum As Integer = 1 To 5
+                    For RecNum As Integer = StartRec To EndRec
                         If File.Exists(Application.StartupPath & "\Graphics\" & FilmName & "Rec" & RecNum.ToString & ".jpg") Then
 
                             Select Case RecNum
@@ -690,7 +689,7 @@ Public Class Utils
                     Next
 
                     'Load Recommended Text
-                    For RecNum As Integer = 1 To 5
+                    For RecNum As Integer = StartRec To EndRec
 
                         Select Case RecNum
 
@@ -1262,7 +1261,7 @@ Public Class Utils
 
 
                     'Download Recommended Pictures
-                    For RecNum As Integer = 1 To 5
+                    For RecNum As Integer = StartRec To EndRec
 
 
                         Dim p3 As String = Application.StartupPath & "\Graphics\" & FilmName & "Rec" & RecNum.ToString & ".jpg"
@@ -1569,7 +1568,7 @@ Public Class Utils
                     sw.WriteLine("<td><div align=" & Chr(34) & "center" & Chr(34) & "></div>&nbsp;</td>")
                 End Try
                 Try
-                    sw.WriteLine("<td><div align=" & Chr(34) & "center" & Chr(34) & ">" & WebUtility.HtmlEncode(f.Gold.ToString) & "</div></td>")
+                    sw.WriteLine("<td><div align=" & Chr(34) & "center" & Chr(34) & ">" & WebUtility.HtmlEncode(f.Gold) & "</div></td>")
                 Catch ex As Exception
                     sw.WriteLine("<td><div align=" & Chr(34) & "center" & Chr(34) & "></div>&nbsp;</td>")
                 End Try
