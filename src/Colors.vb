@@ -365,7 +365,7 @@ Public Class Colors
         TopTen.Label4.ForeColor = Titles
         TopTen.Label5.ForeColor = Titles
         TopTen.Label6.ForeColor = Titles
-        TopTen.LLLL.ForeColor = Titles
+        TopTen.LblGenreTitle.ForeColor = Titles
         TopTen.LblHeader.ForeColor = FilmsGenre
         TopTen.Label10.ForeColor = FilmsGenre
         TopTen.LblFilmName.ForeColor = ParentalRating
@@ -458,7 +458,7 @@ Public Class Colors
         Main.Label6.ForeColor = Titles
         Main.LblCritics.ForeColor = Titles
         Main.LblUsers.ForeColor = Titles
-        Main.LLLL.ForeColor = Titles
+        Main.LblGenreTitle.ForeColor = Titles
         Main.LblUserComments.ForeColor = Titles
         Main.LblCountry.ForeColor = Titles
 

@@ -70,7 +70,7 @@ Partial Class Main
         Me.LblDirector = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.LblTime = New System.Windows.Forms.Label
-        Me.LLLL = New System.Windows.Forms.Label
+        Me.LblGenreTitle = New System.Windows.Forms.Label
         Me.LblGenre = New System.Windows.Forms.Label
         Me.LblCountry = New System.Windows.Forms.Label
         Me.PicCountry = New System.Windows.Forms.PictureBox
@@ -313,7 +313,7 @@ Partial Class Main
         Me.MainPanel.Controls.Add(Me.LblDirector)
         Me.MainPanel.Controls.Add(Me.Label2)
         Me.MainPanel.Controls.Add(Me.LblTime)
-        Me.MainPanel.Controls.Add(Me.LLLL)
+        Me.MainPanel.Controls.Add(Me.LblGenreTitle)
         Me.MainPanel.Controls.Add(Me.LblGenre)
         Me.MainPanel.Controls.Add(Me.LblCountry)
         Me.MainPanel.Controls.Add(Me.PicCountry)
@@ -544,15 +544,15 @@ Partial Class Main
         Me.LblTime.Name = "LblTime"
         Me.LblTime.TabIndex = 21
         '
-        'LLLL
+        'LblGenreTitle
         '
-        Me.LLLL.BackColor = System.Drawing.Color.Transparent
-        Me.LLLL.AutoSize = True
-        Me.LLLL.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
-        Me.LLLL.Location = New System.Drawing.Point(456, 94)
-        Me.LLLL.Text = "Genre :"
-        Me.LLLL.Name = "LLLL"
-        Me.LLLL.TabIndex = 22
+        Me.LblGenreTitle.BackColor = System.Drawing.Color.Transparent
+        Me.LblGenreTitle.AutoSize = True
+        Me.LblGenreTitle.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.LblGenreTitle.Location = New System.Drawing.Point(456, 94)
+        Me.LblGenreTitle.Text = "Genre :"
+        Me.LblGenreTitle.Name = "LblGenreTitle"
+        Me.LblGenreTitle.TabIndex = 22
         '
         'LblGenre
         '
@@ -898,7 +898,7 @@ Partial Class Main
     Friend WithEvents LblDirector As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents LblTime As System.Windows.Forms.Label
-    Friend WithEvents LLLL As System.Windows.Forms.Label
+    Friend WithEvents LblGenreTitle As System.Windows.Forms.Label
     Friend WithEvents LblGenre As System.Windows.Forms.Label
     Friend WithEvents LblCountry As System.Windows.Forms.Label
     Friend WithEvents PicCountry As System.Windows.Forms.PictureBox

@@ -39,7 +39,7 @@ Partial Class TopTen
         Me.PicFilm1 = New System.Windows.Forms.PictureBox
         Me.LblGenre = New System.Windows.Forms.Label
         Me.PicFilm6 = New System.Windows.Forms.PictureBox
-        Me.LLLL = New System.Windows.Forms.Label
+        Me.LblGenreTitle = New System.Windows.Forms.Label
         Me.PicFilm10 = New System.Windows.Forms.PictureBox
         Me.PicStar10 = New System.Windows.Forms.PictureBox
         Me.PicFilm8 = New System.Windows.Forms.PictureBox
@@ -116,7 +116,7 @@ Partial Class TopTen
         Me.CustomPanel1.Controls.Add(Me.PicFilm1)
         Me.CustomPanel1.Controls.Add(Me.LblGenre)
         Me.CustomPanel1.Controls.Add(Me.PicFilm6)
-        Me.CustomPanel1.Controls.Add(Me.LLLL)
+        Me.CustomPanel1.Controls.Add(Me.LblGenreTitle)
         Me.CustomPanel1.Controls.Add(Me.PicFilm10)
         Me.CustomPanel1.Controls.Add(Me.PicStar10)
         Me.CustomPanel1.Controls.Add(Me.PicFilm8)
@@ -269,16 +269,16 @@ Partial Class TopTen
         Me.PicFilm6.TabIndex = 128
         Me.PicFilm6.TabStop = False
         '
-        'LLLL
+        'LblGenreTitle
         '
-        Me.LLLL.AutoSize = True
-        Me.LLLL.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
-        Me.LLLL.ForeColor = System.Drawing.Color.Gold
-        Me.LLLL.Location = New System.Drawing.Point(557, 192)
-        Me.LLLL.Name = "LLLL"
-        Me.LLLL.Size = New System.Drawing.Size(55, 16)
-        Me.LLLL.TabIndex = 154
-        Me.LLLL.Text = "Genre :"
+        Me.LblGenreTitle.AutoSize = True
+        Me.LblGenreTitle.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.LblGenreTitle.ForeColor = System.Drawing.Color.Gold
+        Me.LblGenreTitle.Location = New System.Drawing.Point(557, 192)
+        Me.LblGenreTitle.Name = "LblGenreTitle"
+        Me.LblGenreTitle.Size = New System.Drawing.Size(55, 16)
+        Me.LblGenreTitle.TabIndex = 154
+        Me.LblGenreTitle.Text = "Genre :"
         '
         'PicFilm10
         '
@@ -569,7 +569,7 @@ Partial Class TopTen
     Friend WithEvents PicStar3 As System.Windows.Forms.PictureBox
     Friend WithEvents PicStar2 As System.Windows.Forms.PictureBox
     Friend WithEvents LblGenre As System.Windows.Forms.Label
-    Friend WithEvents LLLL As System.Windows.Forms.Label
+    Friend WithEvents LblGenreTitle As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents LblRating As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label

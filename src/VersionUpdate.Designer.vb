@@ -22,7 +22,7 @@ Partial Class VersionUpdate
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.PanUnKown = New System.Windows.Forms.Panel
+        Me.PanNewVersion = New System.Windows.Forms.Panel
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label12 = New System.Windows.Forms.Label
         Me.Label13 = New System.Windows.Forms.Label
@@ -33,7 +33,7 @@ Partial Class VersionUpdate
         Me.PictureBox14 = New System.Windows.Forms.PictureBox
         Me.PictureBox15 = New System.Windows.Forms.PictureBox
         Me.PictureBox16 = New System.Windows.Forms.PictureBox
-        Me.PanUnKown.SuspendLayout()
+        Me.PanNewVersion.SuspendLayout()
         CType(Me.PictureBox13, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox18, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox17, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -42,23 +42,23 @@ Partial Class VersionUpdate
         CType(Me.PictureBox16, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'PanUnKown
+        'PanNewVersion
         '
-        Me.PanUnKown.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.PanUnKown.Controls.Add(Me.PictureBox13)
-        Me.PanUnKown.Controls.Add(Me.PictureBox18)
-        Me.PanUnKown.Controls.Add(Me.PictureBox17)
-        Me.PanUnKown.Controls.Add(Me.PictureBox14)
-        Me.PanUnKown.Controls.Add(Me.PictureBox15)
-        Me.PanUnKown.Controls.Add(Me.PictureBox16)
-        Me.PanUnKown.Controls.Add(Me.Label11)
-        Me.PanUnKown.Controls.Add(Me.Label12)
-        Me.PanUnKown.Controls.Add(Me.Label13)
-        Me.PanUnKown.Controls.Add(Me.Button4)
-        Me.PanUnKown.Location = New System.Drawing.Point(1, 0)
-        Me.PanUnKown.Name = "PanUnKown"
-        Me.PanUnKown.Size = New System.Drawing.Size(499, 117)
-        Me.PanUnKown.TabIndex = 28
+        Me.PanNewVersion.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.PanNewVersion.Controls.Add(Me.PictureBox13)
+        Me.PanNewVersion.Controls.Add(Me.PictureBox18)
+        Me.PanNewVersion.Controls.Add(Me.PictureBox17)
+        Me.PanNewVersion.Controls.Add(Me.PictureBox14)
+        Me.PanNewVersion.Controls.Add(Me.PictureBox15)
+        Me.PanNewVersion.Controls.Add(Me.PictureBox16)
+        Me.PanNewVersion.Controls.Add(Me.Label11)
+        Me.PanNewVersion.Controls.Add(Me.Label12)
+        Me.PanNewVersion.Controls.Add(Me.Label13)
+        Me.PanNewVersion.Controls.Add(Me.Button4)
+        Me.PanNewVersion.Location = New System.Drawing.Point(1, 0)
+        Me.PanNewVersion.Name = "PanNewVersion"
+        Me.PanNewVersion.Size = New System.Drawing.Size(499, 117)
+        Me.PanNewVersion.TabIndex = 28
         '
         'Label11
         '
@@ -169,13 +169,13 @@ Partial Class VersionUpdate
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.ControlText
         Me.ClientSize = New System.Drawing.Size(500, 118)
-        Me.Controls.Add(Me.PanUnKown)
+        Me.Controls.Add(Me.PanNewVersion)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "VersionUpdate"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "VersionUpdate"
-        Me.PanUnKown.ResumeLayout(False)
-        Me.PanUnKown.PerformLayout()
+        Me.PanNewVersion.ResumeLayout(False)
+        Me.PanNewVersion.PerformLayout()
         CType(Me.PictureBox13, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox18, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox17, System.ComponentModel.ISupportInitialize).EndInit()
@@ -185,7 +185,7 @@ Partial Class VersionUpdate
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents PanUnKown As System.Windows.Forms.Panel
+    Friend WithEvents PanNewVersion As System.Windows.Forms.Panel
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label

@@ -66,7 +66,7 @@ Module Program
     Class Catalogue
         Public Version As String = ""
         Public Films As New List(Of Film)
-        ' Picture number -> title, for the catalogue films and for the other recommended titles.
+        ' Film and picture number -> title, for the catalogue films and the other recommended titles.
         Public Names As New Dictionary(Of Integer, String)
 
         Function NumberOf(title As String) As Integer

@@ -146,7 +146,7 @@ Partial Public Class MyFilmsData
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("FilmsKey", New Global.System.Data.DataColumn() {Me.columnFilmName}, true))
             Me.columnFilmName.AllowDBNull = false
             Me.columnFilmName.Unique = true
-            Me.columnTrailerLink.DefaultValue = CType("""""",String)
+            Me.columnTrailerLink.DefaultValue = """"""
             Me.columnDirector.Caption = "Column1"
             Me.columnBoxOffice.Caption = "Column1"
             Me.columnCritics.Caption = "Column1"
